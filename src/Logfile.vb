@@ -1,0 +1,85 @@
+Imports System.IO
+Public Class Logfile
+    ''' <summary>
+    ''' This also runs on Load, so the window opens filtered to crash entries.
+    ''' </summary>
+    Public Sub Fehler_lesen() Handles Me.Load, RadioButtonFehler.Click
+        ListView1.Items.Clear()
+        RadioButtonFehler.Checked = True
+        Dim rng As Long = 0
+        Dim gesamt = File.ReadAllText(Application.StartupPath + "\Log.log")
+
+        ' vbCrLf is passed to Split as a single character, so only CR separates; rng is CR count
+        ' plus one, e.g. two CRLF-ended lines give 3.
+        For Each line As String In gesamt.Split(vbCrLf)
+            rng += 1
+        Next
+        LabelLogZeilen.Text = "Der Logfile enthält " & rng & " Zeilen"
+        LabelLogPfad.Text = "Pfad zum Logfile: " + Application.StartupPath + "\Log.log"
+        Dim str() As String = File.ReadAllLines(Application.StartupPath + "\Log.log")
+        Dim StrArray() As String
+        ' i runs to rng, which can pass the last index of str; those reads throw inside the Try
+        ' and are skipped.
+        For i As Integer = 0 To rng
+            Try
+                StrArray = str(i).Split("|")
+                Dim fehler As String = StrArray(0)
+                If fehler = "Crash" Then
+                    Dim item As Windows.Forms.ListViewItem
+                    item = Me.ListView1.Items.Add("Zeile : " & i)
+                    ' Six characters is the length of "Crash|", so only the text after the marker
+                    ' is shown.
+                    item.SubItems.Add(str(i).Remove(0, 6))
+                    item = Nothing
+                Else
+                End If
+            Catch ex As Exception
+            End Try
+        Next
+    End Sub
+    Public Sub Button1_Click() Handles RadioButtonLog.Click
+        ListView1.Items.Clear()
+        Dim rng As Long = 0
+        Dim gesamt = File.ReadAllText(Application.StartupPath + "\Log.log")
+        For Each line As String In gesamt.Split(vbCrLf)
+            rng += 1
+        Next
+        LabelLogZeilen.Text = "Der Logfile enthält " & rng & " Zeilen"
+        LabelLogPfad.Text = "Pfad zum Logfile: " + Application.StartupPath + "\Log.log"
+        Dim str() As String = File.ReadAllLines(Application.StartupPath + "\Log.log")
+        Dim item As Windows.Forms.ListViewItem
+        ' The row is added before the Try, so indexes past the file's end still show a numbered
+        ' row without text.
+        For i As Integer = 0 To rng
+            item = Me.ListView1.Items.Add("Zeile : " & i)
+            Try
+                item.SubItems.Add(str(i))
+            Catch ex As Exception
+            End Try
+            item = Nothing
+        Next
+    End Sub
+    Public Sub ButtonNeu_Click() Handles ButtonNeu.Click
+        ListView1.Items.Clear()
+        Dim rng As Long = 0
+        Dim gesamt = File.ReadAllText(Application.StartupPath + "\Log.log")
+        For Each line As String In gesamt.Split(vbCrLf)
+            rng += 1
+        Next
+        LabelLogZeilen.Text = "Der Logfile enthält " & rng & " Zeilen"
+        LabelLogPfad.Text = "Pfad zum Logfile: " + Application.StartupPath + "\Log.log"
+        Dim str() As String = File.ReadAllLines(Application.StartupPath + "\Log.log")
+        Dim item As Windows.Forms.ListViewItem
+        For i As Integer = 0 To rng
+            item = Me.ListView1.Items.Add("Zeile : " & i)
+            Try
+                item.SubItems.Add(str(i))
+            Catch ex As Exception
+            End Try
+            item = Nothing
+        Next
+        ' rng is at least 1, so the loop adds a row and Count - 1 is never negative.
+        ListView1.Items.Item(ListView1.Items.Count - 1).Selected = True
+        ListView1.Select()
+    End Sub
+End Class
