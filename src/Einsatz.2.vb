@@ -321,16 +321,16 @@ Partial Module Einsatz
         ' limit above has been read.
         If Werte = "IST" Then
             IST_zuordnen()
-            wb_parm.wb_parm_lesen()
+            wb_parm_lesen()
         End If
         If Werte = "STD" Then
             STD_zuordnen()
-            wb_parm.wb_parm_lesen()
+            wb_parm_lesen()
         End If
 
         If Werte = "eSTD" Then
             ESTD_zuordnen()
-            wb_parm.wb_parm_lesen()
+            wb_parm_lesen()
         End If
 
     End Sub
