@@ -752,7 +752,7 @@ Module Fahrzeuge
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wib_fz Datei Module FZ_Dateien_lesen | Liste der FZ einlesen ComboBoxFZPrototypen")
         Oberfläche.log()
         Oberfläche.ComboBoxFZPrototypen.Items.Clear()
-        Dim di2 As New System.IO.DirectoryInfo(Modpfadordner & "\Prototypes\Vehicles\" & Oberfläche.ComboBoxProtVerzeichnis.SelectedItem.ToString)
+        Dim di2 As New System.IO.DirectoryInfo(Modpfadordner & "\prototypes\Vehicles\" & Oberfläche.ComboBoxProtVerzeichnis.SelectedItem.ToString)
         Dim aryFis = di2.GetFiles()
         Dim FZXY As Object
         For Each FZXY In aryFis

@@ -126,27 +126,27 @@ Module Map
         ' If no name matches, fp_Pfad and tb_var keep their previous values. tb_var runs 1 to 5 in
         ' the order of the full map list.
         If Oberfläche.ComboBoxMAP.SelectedItem = "Freeplay" Then
-            fp_Pfad = (Oberfläche.ModPfadListe.SelectedItem & "\Specs\fp_params_endless.xml")
+            fp_Pfad = (Oberfläche.ModPfadListe.SelectedItem & "\specs\fp_params_endless.xml")
             tb_var = 1
         End If
         If Oberfläche.ComboBoxMAP.SelectedItem = "Freeplay Deluxe" Then
-            fp_Pfad = (Oberfläche.ModPfadListe.SelectedItem & "\Specs\fp_params_endless_d.xml")
+            fp_Pfad = (Oberfläche.ModPfadListe.SelectedItem & "\specs\fp_params_endless_d.xml")
             tb_var = 2
         End If
         If Oberfläche.ComboBoxMAP.SelectedItem = "Challange" Then
-            fp_Pfad = (Oberfläche.ModPfadListe.SelectedItem & "\Specs\fp_params_challenge.xml")
+            fp_Pfad = (Oberfläche.ModPfadListe.SelectedItem & "\specs\fp_params_challenge.xml")
             tb_var = 3
         End If
         If Oberfläche.ComboBoxMAP.SelectedItem = "Challange Deluxe" Then
-            fp_Pfad = (Oberfläche.ModPfadListe.SelectedItem & "\Specs\fp_params_challenge_d.xml")
+            fp_Pfad = (Oberfläche.ModPfadListe.SelectedItem & "\specs\fp_params_challenge_d.xml")
             tb_var = 4
         End If
         If Oberfläche.ComboBoxMAP.SelectedItem = "Multiplayer" Then
-            fp_Pfad = (Oberfläche.ModPfadListe.SelectedItem & "\Specs\fp_params_endless_mp.xml")
+            fp_Pfad = (Oberfläche.ModPfadListe.SelectedItem & "\specs\fp_params_endless_mp.xml")
             tb_var = 5
         End If
 
-        wb_parm.wb_parm_pfad = (Oberfläche.ModPfadListe.SelectedItem & "\Specs\wb_parm.xml")
+        wb_parm.wb_parm_pfad = (Oberfläche.ModPfadListe.SelectedItem & "\specs\wb_parm.xml")
 
         Werte = "IST"
         Einsatz.Einsatz_lesen()
