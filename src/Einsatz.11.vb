@@ -28,9 +28,9 @@ Partial Module Einsatz
     End Sub
 
     Public Sub laden_test()
-        ' Loading reads Map.fp_Pfad, not fp_Pfad_speichern. This local doc hides the module-level
-        ' one. Only Rating elements directly under the root are read.
-        Dim doc As XElement = XElement.Load(Map.fp_Pfad)
+        ' Loading reads fp_Pfad_speichern, the file speichern_test writes. This local doc hides the
+        ' module-level one. Only Rating elements directly under the root are read.
+        Dim doc As XElement = XElement.Load(fp_Pfad_speichern)
 
         Dim UpperLimitEasy As IEnumerable(Of XAttribute) = doc.Elements("Rating").Elements("UpperLimitEasy").Attributes("value")
 

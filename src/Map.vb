@@ -147,6 +147,8 @@ Module Map
         End If
 
         wb_parm.wb_parm_pfad = (Oberfläche.ModPfadListe.SelectedItem & "\specs\wb_parm.xml")
+        fp_Pfad_speichern = fp_Pfad
+        wb_parm.wb_parm_pfad_speichern = wb_parm.wb_parm_pfad
 
         Werte = "IST"
         Einsatz.Einsatz_lesen()

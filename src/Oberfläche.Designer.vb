@@ -225,7 +225,7 @@ Partial Class Oberfläche
         Me.LabelCounter = New System.Windows.Forms.Label()
         Me.ComboBoxCounter = New System.Windows.Forms.ComboBox()
         Me.LabelSpeed = New System.Windows.Forms.Label()
-        Me.ComboBox8 = New System.Windows.Forms.ComboBox()
+        Me.ComboBox8 = New Configurator_8.Auswahlliste()
         Me.LabelSpender = New System.Windows.Forms.Label()
         Me.ComboBoxSpender = New System.Windows.Forms.ComboBox()
         Me.LabelWibFZ = New System.Windows.Forms.Label()
@@ -3752,7 +3752,7 @@ Partial Class Oberfläche
     Friend WithEvents LabelCounter As System.Windows.Forms.Label
     Friend WithEvents ComboBoxCounter As System.Windows.Forms.ComboBox
     Friend WithEvents LabelSpeed As System.Windows.Forms.Label
-    Friend WithEvents ComboBox8 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox8 As Configurator_8.Auswahlliste
     Friend WithEvents LabelSpender As System.Windows.Forms.Label
     Friend WithEvents ComboBoxSpender As System.Windows.Forms.ComboBox
     Friend WithEvents LabelWibFZ As System.Windows.Forms.Label

@@ -62,6 +62,7 @@ Public Class Oberfläche
         Try
             Map.Auswahl_klick()
             Map.map_lesen_IST()
+            Spender_eintragen()
         Catch ex As Exception
             Logbox.Items.Add("Crash| Oberfläche | Map lesen | " & ex.Message)
             log()
@@ -192,6 +193,274 @@ Public Class Oberfläche
 
     Public Sub CheckBoxTooltips_CheckedChanged() Handles CheckBoxTooltips.CheckedChanged
         Zustand_zeigen(CheckBoxTooltips, "Tooltips anzeigen", "Tooltips nicht anzeigen")
+    End Sub
+
+#End Region
+
+#Region "Freeplay und Missionen"
+
+    Private Sub ButtonIst_Click() Handles ButtonIst.Click
+        Einsatz.fp_parm_eintragen_ist_FW()
+        wb_parm.wb_parm_ist_eintragen()
+    End Sub
+
+    Private Sub ButtonSTD_Click() Handles ButtonSTD.Click
+        Einsatz.fp_parm_eintragen_STD_FW()
+        wb_parm.wb_parm_STD_eintragen()
+    End Sub
+
+    Private Sub ButtonESTD_Click() Handles ButtonESTD.Click
+        Einsatz.fp_parm_eintragen_eSTD_FW()
+        wb_parm.wb_parm_eSTD_eintragen()
+    End Sub
+
+    Private Sub ButtonParmSpeichern_Click() Handles ButtonParmSpeichern.Click
+        Einsatz.fp_parm_speichern()
+    End Sub
+
+    Private Sub ButtonRatingSpeichern_Click() Handles ButtonRatingSpeichern.Click
+        Einsatz.speichern_test()
+    End Sub
+
+    Private Sub ButtonRatingLaden_Click() Handles ButtonRatingLaden.Click
+        Einsatz.laden_test()
+    End Sub
+
+    ''' <summary>
+    ''' Die Spendernamen der drei Parameterdateien, jeder einmal; der Name der Mod ist gewählt.
+    ''' </summary>
+    Public Sub Spender_eintragen()
+        ComboBoxSpender.Items.Clear()
+        For Each Name As String In {WM_FAN_ist, WM_FAN_STD, WM_FAN_eSTD}
+            If Name <> Nothing AndAlso Not ComboBoxSpender.Items.Contains(Name) Then
+                ComboBoxSpender.Items.Add(Name)
+            End If
+        Next
+        ComboBoxSpender.SelectedItem = WM_FAN_ist
+    End Sub
+
+    Private Sub TextBox100_TextChanged() Handles TextBox100.TextChanged
+        checkboxen.bewerten100()
+    End Sub
+
+    Private Sub TextBox101_TextChanged() Handles TextBox101.TextChanged
+        checkboxen.bewerten101()
+    End Sub
+
+    Private Sub TextBox102_TextChanged() Handles TextBox102.TextChanged
+        checkboxen.bewerten102()
+    End Sub
+
+    Private Sub TextBox103_TextChanged() Handles TextBox103.TextChanged
+        checkboxen.bewerten103()
+    End Sub
+
+    Private Sub TextBox104_TextChanged() Handles TextBox104.TextChanged
+        checkboxen.bewerten104()
+    End Sub
+
+    Private Sub TextBox105_TextChanged() Handles TextBox105.TextChanged
+        checkboxen.bewerten105()
+    End Sub
+
+    Private Sub TextBox106_TextChanged() Handles TextBox106.TextChanged
+        checkboxen.bewerten106()
+    End Sub
+
+    Private Sub TextBox107_TextChanged() Handles TextBox107.TextChanged
+        checkboxen.bewerten107()
+    End Sub
+
+    Private Sub TextBox108_TextChanged() Handles TextBox108.TextChanged
+        checkboxen.bewerten108()
+    End Sub
+
+    Private Sub TextBox109_TextChanged() Handles TextBox109.TextChanged
+        checkboxen.bewerten109()
+    End Sub
+
+    Private Sub TextBox110_TextChanged() Handles TextBox110.TextChanged
+        checkboxen.bewerten110()
+    End Sub
+
+    Private Sub TextBox111_TextChanged() Handles TextBox111.TextChanged
+        checkboxen.bewerten111()
+    End Sub
+
+    Private Sub TextBox112_TextChanged() Handles TextBox112.TextChanged
+        checkboxen.bewerten112()
+    End Sub
+
+    Private Sub TextBoxFW1_TextChanged() Handles TextBoxFW1.TextChanged
+        checkboxen.FW10()
+    End Sub
+
+    Private Sub TextBoxFW2_TextChanged() Handles TextBoxFW2.TextChanged
+        checkboxen.FW2()
+    End Sub
+
+    Private Sub TextBoxFW3_TextChanged() Handles TextBoxFW3.TextChanged
+        checkboxen.FW3()
+    End Sub
+
+    Private Sub TextBoxFW4_TextChanged() Handles TextBoxFW4.TextChanged
+        checkboxen.FW4()
+    End Sub
+
+    Private Sub TextBoxFW5_TextChanged() Handles TextBoxFW5.TextChanged
+        checkboxen.FW5()
+    End Sub
+
+    Private Sub TextBoxFW6_TextChanged() Handles TextBoxFW6.TextChanged
+        checkboxen.FW6()
+    End Sub
+
+    Private Sub TextBoxFW7_TextChanged() Handles TextBoxFW7.TextChanged
+        checkboxen.FW7()
+    End Sub
+
+    Private Sub TextBoxFW8_TextChanged() Handles TextBoxFW8.TextChanged
+        checkboxen.FW8()
+    End Sub
+
+    Private Sub TextBoxFW9_TextChanged() Handles TextBoxFW9.TextChanged
+        checkboxen.FW9()
+    End Sub
+
+    Private Sub TextBoxPOL1_TextChanged() Handles TextBoxPOL1.TextChanged
+        checkboxen.POL1()
+    End Sub
+
+    Private Sub TextBoxPOL2_TextChanged() Handles TextBoxPOL2.TextChanged
+        checkboxen.POL2()
+    End Sub
+
+    Private Sub TextBoxPOL3_TextChanged() Handles TextBoxPOL3.TextChanged
+        checkboxen.POL3()
+    End Sub
+
+    Private Sub TextBoxPOL4_TextChanged() Handles TextBoxPOL4.TextChanged
+        checkboxen.POL4()
+    End Sub
+
+    Private Sub TextBoxPOL5_TextChanged() Handles TextBoxPOL5.TextChanged
+        checkboxen.POL5()
+    End Sub
+
+    Private Sub TextBoxPOL6_TextChanged() Handles TextBoxPOL6.TextChanged
+        checkboxen.POL6()
+    End Sub
+
+    Private Sub TextBoxPOL7_TextChanged() Handles TextBoxPOL7.TextChanged
+        checkboxen.POL7()
+    End Sub
+
+    Private Sub TextBoxPOL8_TextChanged() Handles TextBoxPOL8.TextChanged
+        checkboxen.POL8()
+    End Sub
+
+    Private Sub TextBoxPOL9_TextChanged() Handles TextBoxPOL9.TextChanged
+        checkboxen.POL9()
+    End Sub
+
+    Private Sub TextBoxPOL10_TextChanged() Handles TextBoxPOL10.TextChanged
+        checkboxen.POL10()
+    End Sub
+
+    Private Sub TextBoxPOL11_TextChanged() Handles TextBoxPOL11.TextChanged
+        checkboxen.POL11()
+    End Sub
+
+    Private Sub TextBoxPOL12_TextChanged() Handles TextBoxPOL12.TextChanged
+        checkboxen.POL12()
+    End Sub
+
+    Private Sub TextBoxPOL13_TextChanged() Handles TextBoxPOL13.TextChanged
+        checkboxen.POL13()
+    End Sub
+
+    Private Sub TextBoxPOL14_TextChanged() Handles TextBoxPOL14.TextChanged
+        checkboxen.POL14()
+    End Sub
+
+    Private Sub TextBoxPOL15_TextChanged() Handles TextBoxPOL15.TextChanged
+        checkboxen.POL15()
+    End Sub
+
+    Private Sub TextBoxPOL16_TextChanged() Handles TextBoxPOL16.TextChanged
+        checkboxen.POL16()
+    End Sub
+
+    Private Sub TextBoxPOL17_TextChanged() Handles TextBoxPOL17.TextChanged
+        checkboxen.POL17()
+    End Sub
+
+    Private Sub TextBoxPOL18_TextChanged() Handles TextBoxPOL18.TextChanged
+        checkboxen.POL18()
+    End Sub
+
+    Private Sub TextBoxPOL19_TextChanged() Handles TextBoxPOL19.TextChanged
+        checkboxen.POL19()
+    End Sub
+
+    Private Sub TextBoxPOL20_TextChanged() Handles TextBoxPOL20.TextChanged
+        checkboxen.POL20()
+    End Sub
+
+    Private Sub TextBoxPOL21_TextChanged() Handles TextBoxPOL21.TextChanged
+        checkboxen.POL21()
+    End Sub
+
+    Private Sub TextBoxPOL22_TextChanged() Handles TextBoxPOL22.TextChanged
+        checkboxen.POL22()
+    End Sub
+
+    Private Sub TextBoxPOL23_TextChanged() Handles TextBoxPOL23.TextChanged
+        checkboxen.POL23()
+    End Sub
+
+    Private Sub TextBoxPOL24_TextChanged() Handles TextBoxPOL24.TextChanged
+        checkboxen.POL24()
+    End Sub
+
+    Private Sub TextBoxRD1_TextChanged() Handles TextBoxRD1.TextChanged
+        checkboxen.RD1()
+    End Sub
+
+    Private Sub TextBoxRD2_TextChanged() Handles TextBoxRD2.TextChanged
+        checkboxen.RD2()
+    End Sub
+
+    Private Sub TextBoxRD3_TextChanged() Handles TextBoxRD3.TextChanged
+        checkboxen.RD3()
+    End Sub
+
+    Private Sub TextBoxRD4_TextChanged() Handles TextBoxRD4.TextChanged
+        checkboxen.RD4()
+    End Sub
+
+    Private Sub TextBoxRD5_TextChanged() Handles TextBoxRD5.TextChanged
+        checkboxen.RD5()
+    End Sub
+
+    Private Sub TextBoxRD6_TextChanged() Handles TextBoxRD6.TextChanged
+        checkboxen.RD6()
+    End Sub
+
+    Private Sub TextBoxSonstige1_TextChanged() Handles TextBoxSonstige1.TextChanged
+        checkboxen.sonst1()
+    End Sub
+
+    Private Sub TextBoxSonstige2_TextChanged() Handles TextBoxSonstige2.TextChanged
+        checkboxen.sonst2()
+    End Sub
+
+    Private Sub TextBoxSonstige3_TextChanged() Handles TextBoxSonstige3.TextChanged
+        checkboxen.sonst3()
+    End Sub
+
+    Private Sub TextBoxSonstige4_TextChanged() Handles TextBoxSonstige4.TextChanged
+        checkboxen.sonst4()
     End Sub
 
 #End Region

@@ -728,8 +728,8 @@ Module wb_parm
         Oberfläche.log()
         Dim mission200Eintrag As IEnumerable(Of XElement) = From T17_1 As XElement In eg.Elements("string") Where T17_1.@name = "DOC_MISSION200" Select T17_1
         ' DOC_MISSION200 is not taken from the form. It is set from spenderkeyJA, which only the
-        ' read in wb_parm_lesen assigns.
-        mission200Eintrag.Value = CStr(spenderkeyJA)
+        ' read in wb_parm_lesen assigns; without it 0 is written, which the read converts back.
+        mission200Eintrag.Value = CStr(Val(spenderkeyJA))
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_MISSION200 " & mission200Eintrag.Value)
         Oberfläche.log()
 

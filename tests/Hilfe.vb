@@ -59,6 +59,24 @@ Friend Module Hilfe
         Return Fenster
     End Function
 
+    ''' <summary>
+    ''' Führt die Aktion aus und schließt dabei jedes Meldungsfenster, das sie modal öffnet.
+    ''' </summary>
+    Sub Mit_Meldungen(ByVal Aktion As Action)
+        Dim Uhr As New Timer With {.Interval = 100}
+        AddHandler Uhr.Tick, Sub()
+                                 For Each Fenster In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList
+                                     Fenster.Close()
+                                 Next
+                             End Sub
+        Uhr.Start()
+        Try
+            Aktion()
+        Finally
+            Uhr.Dispose()
+        End Try
+    End Sub
+
     Function Pfad_im_Mod(ByVal Spiel As String, ByVal Datei As String) As String
         Return Path.Combine(Spiel, "Mods", "Musterstadt", Datei)
     End Function
