@@ -108,6 +108,10 @@ Public Class Oberfläche
         End If
     End Sub
 
+    Private Sub ButtonCfgSpeichern_Click() Handles ButtonCfgSpeichern.Click
+        cfg.cfg_speichern()
+    End Sub
+
     ''' <summary>
     ''' Prozentwert als Text mit Punkt, wie ihn Em4.cfg erwartet, z.B. 0,75 wird "0.75".
     ''' </summary>

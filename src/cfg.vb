@@ -371,18 +371,18 @@ Module cfg
             End If
 
             If Grafikeinstellungen = ("e3_nomodelshadow;e3_middetail;e3_lowdetail") Then
-                Oberfläche.CheckBoxBodenschatten.Checked = True And True = False
-                Oberfläche.CheckBoxObjektschatten.Checked = True And True = True
+                Oberfläche.CheckBoxBodenschatten.Checked = True And True = True
+                Oberfläche.CheckBoxObjektschatten.Checked = True And True = False
             End If
 
             If Grafikeinstellungen = ("e3_nomodelshadow;e3_middetail") Then
-                Oberfläche.CheckBoxBodenschatten.Checked = True And True = False
-                Oberfläche.CheckBoxObjektschatten.Checked = True And True = True
+                Oberfläche.CheckBoxBodenschatten.Checked = True And True = True
+                Oberfläche.CheckBoxObjektschatten.Checked = True And True = False
             End If
 
             If Grafikeinstellungen = ("e3_nomodelshadow") Then
-                Oberfläche.CheckBoxBodenschatten.Checked = True And True = False
-                Oberfläche.CheckBoxObjektschatten.Checked = True And True = True
+                Oberfläche.CheckBoxBodenschatten.Checked = True And True = True
+                Oberfläche.CheckBoxObjektschatten.Checked = True And True = False
             End If
 
             If Grafikeinstellungen = ("e3_middetail;e3_lowdetail") Then
