@@ -520,7 +520,7 @@ Module Fahrzeuge
         dirFZ = New System.IO.DirectoryInfo(proto)
         FZOrdner = dirFZ.GetDirectories()
         For Each dirF In FZOrdner
-            Oberfläche.ComboBoxProtVerzeichnis.Items.Add(dirF)
+            Oberfläche.ComboBoxProtVerzeichnis.Items.Add(dirF.Name)
         Next
 
 
@@ -629,7 +629,7 @@ Module Fahrzeuge
         Dim aryFis As IO.FileInfo() = di.GetFiles()
         Dim dra As IO.FileInfo
         For Each dra In aryFis
-            Oberfläche.ComboBoxSoSi.Items.Add(dra)
+            Oberfläche.ComboBoxSoSi.Items.Add(dra.Name)
         Next
 
         ' This entry is added after the siren files so that index 0 has something to select.
@@ -756,7 +756,7 @@ Module Fahrzeuge
         Dim aryFis = di2.GetFiles()
         Dim FZXY As Object
         For Each FZXY In aryFis
-            Oberfläche.ComboBoxFZPrototypen.Items.Add(FZXY)
+            Oberfläche.ComboBoxFZPrototypen.Items.Add(FZXY.Name)
         Next
         Oberfläche.ComboBoxFZPrototypen.Items.Add("FZ-Datei nicht gefunden")
 

@@ -502,6 +502,51 @@ Public Class Oberfläche
         End If
     End Sub
 
+    ''' <summary>
+    ''' Öffnet den Dialog, der ein neues Fahrzeug mit oder ohne Tore anlegt.
+    ''' </summary>
+    Private Sub ButtonNeu_Click() Handles ButtonNeu.Click
+        FZ_mit_Tor.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Zurück zum Fahrzeug, das vor dem neuen gewählt war; ButtonNeu bekommt seine Farbe zurück.
+    ''' </summary>
+    Private Sub ButtonNeuesFZAbb_Click() Handles ButtonNeuesFZAbb.Click
+        ComboBoxWibFZ.SelectedIndex = Fahrzeuge.AltesFZ
+        ButtonNeu.BackColor = SystemColors.Control
+        ButtonNeu.UseVisualStyleBackColor = True
+        ButtonNeuesFZAbb.Visible = False
+    End Sub
+
+    Private Sub ButtonFZSpeichern_Click() Handles ButtonFZSpeichern.Click
+        Fahrzeuge.einzel_FZ_Speichern()
+    End Sub
+
+    Private Sub ComboBoxProtVerzeichnis_SelectedIndexChanged() Handles ComboBoxProtVerzeichnis.SelectedIndexChanged
+        If ComboBoxProtVerzeichnis.SelectedIndex >= 0 Then
+            Fahrzeuge.FZ_Dateien_lesen()
+        End If
+    End Sub
+
+    Private Sub ComboBoxFZPrototypen_SelectedIndexChanged() Handles ComboBoxFZPrototypen.SelectedIndexChanged
+        If ComboBoxFZPrototypen.SelectedIndex >= 0 Then
+            Fahrzeuge.FZ_Datei_bestimmt()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Nur die Wahl des Benutzers; das Füllen in FZ_Ausgewaelt löst dieses Ereignis nicht aus.
+    ''' </summary>
+    Private Sub ComboBoxSoSi_SelectionChangeCommitted() Handles ComboBoxSoSi.SelectionChangeCommitted
+        Try
+            Fahrzeuge.neues_Horn()
+        Catch ex As Exception
+            Logbox.Items.Add("Crash| Oberfläche | neues_Horn | " & ex.Message)
+            log()
+        End Try
+    End Sub
+
 #End Region
 
 End Class

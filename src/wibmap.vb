@@ -33,7 +33,6 @@ Module wibmap
                     ' both lists keep the same indexes.
                     Oberfläche.ComboBoxMapin.Items.Add(FZin)
                     Oberfläche.ListBox1.Items.Add(Nr)
-                    Fahrzeuge.Nr = Nr
                 Catch ex As Exception
                 End Try
 
