@@ -549,4 +549,24 @@ Public Class Oberfläche
 
 #End Region
 
+#Region "AAO und Map"
+
+    Private Sub ComboBoxAAOEinheiten_SelectedIndexChanged() Handles ComboBoxAAOEinheiten.SelectedIndexChanged
+        If ComboBoxAAOEinheiten.SelectedIndex >= 0 Then
+            AAO.Zug_lesen()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' ListBox7 hält zum selben Index den MAPIT-Schlüssel des gewählten Eintrags.
+    ''' </summary>
+    Private Sub ComboBox3_SelectedIndexChanged() Handles ComboBox3.SelectedIndexChanged
+        If ComboBox3.SelectedIndex >= 0 Then
+            Anfahrt_verzögern = ListBox7.Items(ComboBox3.SelectedIndex)
+            wibmap.Verzögerung()
+        End If
+    End Sub
+
+#End Region
+
 End Class

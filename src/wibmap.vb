@@ -105,6 +105,7 @@ Module wibmap
                     Dim fzpath As String = modpfadordner & "\specs\wib_fz.xml"
                     sr = New StreamReader(fzpath, System.Text.Encoding.GetEncoding("UTF-16"))
                     wib_fz = XElement.Load(sr)
+                    sr.Close()
                     ' Looks up the name by the last three digits, e.g. "001234" gives "FZKEN1234".
                     Dim MAP_FZ_2 = From i In wib_fz.Elements("string") Where i.@name = ("FZKEN1" & FZ_Nr.Substring(3)) Select i
                     FZ_Nr = FZ_Nr & " \ " & MAP_FZ_2.Value

@@ -7,4 +7,4 @@ out=tests/bin/Debug/net48
 pakete=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
 cp "$pakete/xunit.runner.console/2.9.3/tools/net472/"* "$out/"
 export MONO_IOMAP=all LANG=de_DE.UTF-8 MONO_REGISTRY_PATH="$(mktemp -d)"
-xvfb-run -a mono "$out/xunit.console.exe" "$out/Configurator8.Tests.dll" "$@"
+timeout 900 xvfb-run -a mono "$out/xunit.console.exe" "$out/Configurator8.Tests.dll" "$@"
