@@ -13,7 +13,11 @@ for key in "emergency 4" "emergency 4 deluxe"; do
 done
 echo "Spielkopie: $work/game"
 export MONO_REGISTRY_PATH="$work/registry" MONO_IOMAP=all LANG=de_DE.UTF-8
+# Alle Starts teilen ein eigenes Netz nur mit Loopback: zwei Kopien können den Mitspieler-Abgleich
+# über 127.0.0.1 versuchen, ohne dass etwas den Rechner verlässt.
+ip netns add configurator8 2>/dev/null || true
+ip -n configurator8 link set lo up
 if [ -z "$DISPLAY" ]; then
-  exec xvfb-run -a mono src/bin/Debug/net48/Configurator8.exe
+  exec ip netns exec configurator8 xvfb-run -a mono src/bin/Debug/net48/Configurator8.exe
 fi
-exec mono src/bin/Debug/net48/Configurator8.exe
+exec ip netns exec configurator8 mono src/bin/Debug/net48/Configurator8.exe

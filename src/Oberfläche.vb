@@ -31,6 +31,14 @@ Public Class Oberfläche
         Logbox.TopIndex = Logbox.Items.Count - 1
     End Sub
 
+    Private Sub LogfileToolStripMenuItem_Click() Handles LogfileToolStripMenuItem.Click
+        Logfile.Show()
+    End Sub
+
+    Private Sub MPAbgleichToolStripMenuItem_Click() Handles MPAbgleichToolStripMenuItem.Click
+        MP_Abgleich.Show()
+    End Sub
+
 #End Region
 
 #Region "Mod und Map"
