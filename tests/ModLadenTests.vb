@@ -25,19 +25,23 @@ Public Class ModLadenTests
     End Sub
 
     <Fact>
-    Public Sub Andere_Map_zeigt_ihre_Werte_und_bleibt_beim_naechsten_Laden_gewaehlt()
+    Public Sub Andere_Map_und_Melder_bleiben_beim_naechsten_Laden_gewaehlt()
         Dim Spiel = Spiel_kopieren()
         Dim F = Starten()
         Dim Challenge = Pfad_im_Mod(Spiel, "specs/fp_params_challenge.xml")
         Assert.NotEqual(Frequenz(Challenge, "EFPRandomFire"), F.TextBoxFW1.Text)
 
         F.ComboBoxMAP.SelectedItem = "Challange"
+        F.CheckBox1.Checked = False
 
         Assert.Equal(Frequenz(Challenge, "EFPRandomFire"), F.TextBoxFW1.Text)
         Assert.Equal("8 Uhr", F.ComboDienst.SelectedItem)
-        Assert.Equal("Challange", Wert(Path.Combine(Application.StartupPath, "oldSettings.xml"), "Map"))
+        Dim Einstellungen = Path.Combine(Application.StartupPath, "oldSettings.xml")
+        Assert.Equal({"Challange", "Melder nicht anzeigen"}, {Wert(Einstellungen, "Map"), Wert(Einstellungen, "TB0")})
         F = Starten(False)
         Assert.Equal("Challange", F.ComboBoxMAP.SelectedItem)
+        Assert.False(F.CheckBox1.Checked)
+        Assert.Equal(Color.Red, F.CheckBox1.ForeColor)
         Assert.Equal(Frequenz(Challenge, "EFPRandomFire"), F.TextBoxFW1.Text)
     End Sub
 
