@@ -66,6 +66,9 @@ Module Fahrzeuge
         Oberfläche.ListBoxFZLadung.Items.Clear()
         Oberfläche.ListBoxFZNummer.Items.Clear()
         Oberfläche.ComboBoxProtVerzeichnis.Items.Clear()
+        Oberfläche.ToolStripComboBox1.Items.Clear()
+        Oberfläche.ComboBox2.Items.Clear()
+        Oberfläche.ListBox4.Items.Clear()
 
         'FZ (angefordert) auslesen
         sr = New IO.StreamReader(CStr(Modpfadordner & "\specs\wib_fz.xml"), System.Text.Encoding.GetEncoding("UTF-16"))

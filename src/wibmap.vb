@@ -15,6 +15,10 @@ Module wibmap
         Try
             Oberfläche.ComboBoxMapin.Items.Clear()
             Oberfläche.ListBox1.Items.Clear()
+            Oberfläche.ComboBox3.Items.Clear()
+            Oberfläche.ListBox7.Items.Clear()
+            Oberfläche.ComboBox7.Items.Clear()
+            Oberfläche.ListBox6.Items.Clear()
             ' Cleared here so no old deceleration stays shown until Verzögerung fills it again.
             Oberfläche.TextBox4.Text = " "
 

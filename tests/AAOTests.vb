@@ -28,7 +28,7 @@ Public Class AAOTests
     End Sub
 
     <Fact>
-    Public Sub Verzoegerung_ist_MAPIT_mal_MAPVZ1001()
+    Public Sub Verzoegerung_ist_MAPIT_mal_MAPVZ1001_und_Listen_wachsen_beim_Neuladen_nicht()
         Spiel_kopieren()
         Dim F = Starten()
         F.TabControl1.SelectedTab = F.TabPageMap
@@ -38,5 +38,8 @@ Public Class AAOTests
         Assert.Equal("100", F.TextBox4.Text)
         F.ComboBox3.SelectedIndex = 1
         Assert.Equal("50", F.TextBox4.Text)
+
+        F.ComboBoxModName.SelectedIndex = 1
+        Assert.Equal({3, 3}, {F.ComboBox3.Items.Count, F.ComboBox7.Items.Count})
     End Sub
 End Class

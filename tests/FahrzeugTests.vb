@@ -50,6 +50,7 @@ Public Class FahrzeugTests
         Assert.Equal({&HFF, &HFE}, File.ReadAllBytes(Pfad_im_Mod(Spiel, "specs/wib_fz.xml")).Take(2).Select(Function(b) CInt(b)).ToArray)
         Assert.Equal("ZBBBABBBBBBBBBBBBBBBBBBBB", Wert_in(Wib_fz(Spiel), "FZLAD1003"))
         Assert.Equal("RTW 2", Wert_in(Wib_fz(Spiel), "FZKEN1003"))
+        Assert.Equal(4, F.ToolStripComboBox1.Items.Count)
     End Sub
 
     <Fact>
