@@ -920,15 +920,7 @@ Module Fahrzeuge
             Oberfläche.Logbox.Items.Add("--> Verarbeiten der wib_fz Datei Module Fahrzeuge | Neues_FZ")
             Oberfläche.log()
 
-            Oberfläche.ButtonNeuesFZAbb.Visible = True
             AltesFZ = Oberfläche.ComboBoxWibFZ.SelectedIndex
-            Oberfläche.TextBoxFunkName.BackColor = Color.Red
-            Oberfläche.TextBoxFZCode1.BackColor = Color.Red
-            Oberfläche.TextBoxFZCode2.BackColor = Color.Red
-            Oberfläche.TextBoxFZCode3.BackColor = Color.Red
-            Oberfläche.TextBoxFZCode4.BackColor = Color.Red
-            Oberfläche.TextBoxFZCode5.BackColor = Color.Red
-            Oberfläche.TextBoxFZCode6.BackColor = Color.Red
             Oberfläche.ButtonNeu.BackColor = Color.Red
             Oberfläche.Logbox.Items.Add("Module Fahrzeuge | Neues_FZ()| Eingabefelder Farbe geändert")
             Oberfläche.log()
@@ -1017,6 +1009,14 @@ Module Fahrzeuge
             Oberfläche.ComboBoxWibFZ_SelectedIndexChanged()
 
             einzel_FZ_Speichern()
+            Oberfläche.ButtonNeuesFZAbb.Visible = True
+            Oberfläche.TextBoxFunkName.BackColor = Color.Red
+            Oberfläche.TextBoxFZCode1.BackColor = Color.Red
+            Oberfläche.TextBoxFZCode2.BackColor = Color.Red
+            Oberfläche.TextBoxFZCode3.BackColor = Color.Red
+            Oberfläche.TextBoxFZCode4.BackColor = Color.Red
+            Oberfläche.TextBoxFZCode5.BackColor = Color.Red
+            Oberfläche.TextBoxFZCode6.BackColor = Color.Red
             Oberfläche.TextBoxFunkName.Enabled = True
             Oberfläche.Logbox.Items.Add("Module Fahrzeuge | Neues_FZ()| neues Fahrzeug gespeichert ")
             Oberfläche.log()
@@ -1035,15 +1035,7 @@ Module Fahrzeuge
             Oberfläche.Logbox.Items.Add("--> Verarbeiten der wib_fz Datei Module Fahrzeuge | Neues_FZ")
             Oberfläche.log()
 
-            Oberfläche.ButtonNeuesFZAbb.Visible = True
             AltesFZ = Oberfläche.ComboBoxWibFZ.SelectedIndex
-            Oberfläche.TextBoxFunkName.BackColor = Color.Red
-            Oberfläche.TextBoxFZCode1.BackColor = Color.Red
-            Oberfläche.TextBoxFZCode2.BackColor = Color.Red
-            Oberfläche.TextBoxFZCode3.BackColor = Color.Red
-            Oberfläche.TextBoxFZCode4.BackColor = Color.Red
-            Oberfläche.TextBoxFZCode5.BackColor = Color.Red
-            Oberfläche.TextBoxFZCode6.BackColor = Color.Red
             Oberfläche.ButtonNeu.BackColor = Color.Red
             Oberfläche.Logbox.Items.Add("Module Fahrzeuge | Neues_FZ()| Eingabefelder Farbe geändert")
             Oberfläche.log()
@@ -1135,6 +1127,14 @@ Module Fahrzeuge
             Oberfläche.ComboBoxWibFZ_SelectedIndexChanged()
 
             einzel_FZ_Speichern()
+            Oberfläche.ButtonNeuesFZAbb.Visible = True
+            Oberfläche.TextBoxFunkName.BackColor = Color.Red
+            Oberfläche.TextBoxFZCode1.BackColor = Color.Red
+            Oberfläche.TextBoxFZCode2.BackColor = Color.Red
+            Oberfläche.TextBoxFZCode3.BackColor = Color.Red
+            Oberfläche.TextBoxFZCode4.BackColor = Color.Red
+            Oberfläche.TextBoxFZCode5.BackColor = Color.Red
+            Oberfläche.TextBoxFZCode6.BackColor = Color.Red
             Oberfläche.TextBoxFunkName.Enabled = True
             Oberfläche.Logbox.Items.Add("Module Fahrzeuge | Neues_FZ()| neues Fahrzeug gespeichert ")
             Oberfläche.log()
@@ -1149,7 +1149,7 @@ Module Fahrzeuge
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wib_fz Datei Module Fahrzeuge | neues_Horn")
         Oberfläche.log()
 
-        If HEX_Rechnen <> Oberfläche.TextBoxFZCode4.Text Then
+        If CStr(HEX_Rechnen) <> Oberfläche.TextBoxFZCode4.Text Then
             Dim DEK As Object = Hex(97)
             MsgBox(DEK)
             Dim DeZ = CLng("&H" & DEK)
@@ -1170,79 +1170,79 @@ Module Fahrzeuge
             End If
 
             If Oberfläche.ComboBoxSoSi.SelectedItem = "lf16.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "lf16.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 2)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "tlf818.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "tlf818.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 3)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "rw.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "rw.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 4)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "dlk_horn_orig.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "dlk_horn_orig.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 5)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "gtlf.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "gtlf.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 6)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "lfz.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "lfz.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 7)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "rtwbb.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "rtwbb.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 8)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "dlk.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "dlk.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 9)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "dekon.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "dekon.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 10)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "presslsim.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "presslsim.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 12)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "rtk_stadt.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "rtk_stadt.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 17)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "tlf_stadt.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "tlf_stadt.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 18)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "topas2_ehorn.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "topas2_ehorn.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 19)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "stw.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "stw.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 20)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "ehorn.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "ehorn.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 21)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "bosch.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "bosch.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 22)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "elw.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "elw.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 23)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "itw.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "itw.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 24)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "tlf_stadt.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "tlf_stadt.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 18)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "s620.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "s620.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 28)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "rtk_land.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "rtk_land.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 33)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "tlf_land.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "tlf_land.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 34)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "topas1_ehorn.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "topas1_ehorn.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 35)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "tlf_land.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "tlf_land.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 34)
             End If
             If Oberfläche.ComboBoxSoSi.SelectedItem = "l620.wav" Then
-                Oberfläche.TextBoxFZCode4.Text = "l620.wav"
+                Oberfläche.TextBoxFZCode4.Text = Chr(96 + 44)
             End If
         Else
 

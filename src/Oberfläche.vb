@@ -547,12 +547,7 @@ Public Class Oberfläche
     ''' Nur die Wahl des Benutzers; das Füllen in FZ_Ausgewaelt löst dieses Ereignis nicht aus.
     ''' </summary>
     Private Sub ComboBoxSoSi_SelectionChangeCommitted() Handles ComboBoxSoSi.SelectionChangeCommitted
-        Try
-            Fahrzeuge.neues_Horn()
-        Catch ex As Exception
-            Logbox.Items.Add("Crash| Oberfläche | neues_Horn | " & ex.Message)
-            log()
-        End Try
+        Fahrzeuge.neues_Horn()
     End Sub
 
 #End Region

@@ -35,21 +35,26 @@ Public Class FahrzeugTests
     End Sub
 
     <Fact>
-    Public Sub Geaendertes_Fahrzeug_wird_gespeichert_und_wieder_gezeigt()
+    Public Sub Geaendertes_Fahrzeug_mit_gewaehlter_Sirene_wird_gespeichert_und_wieder_gezeigt()
         Dim Spiel = Spiel_kopieren()
         Starten()
         Dim F = Fahrzeug_zeigen(Spiel, "RTW 1")
         F.TextBoxFunkName.Text = "RTW 2"
         F.TextBoxLZL1.Text = "Z"
+        F.ComboBoxSoSi.SelectedItem = "tlf818.wav"
+        ' Wie eine Wahl des Benutzers: nur sie löst SelectionChangeCommitted aus.
+        Mit_Meldungen(Sub() GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.ComboBoxSoSi, {EventArgs.Empty}))
+        Assert.Equal("c", F.TextBoxFZCode4.Text)
 
         Mit_Meldungen(AddressOf F.ButtonFZSpeichern.PerformClick)
 
         Fahrzeug_zeigen(Spiel, "DLK 23")
         Fahrzeug_zeigen(Spiel, "RTW 2")
-        Assert.Equal({"1003", "Z", "Rettung", "rtw.e4p"}, {F.TextBoxFZNummer.Text, F.TextBoxLZL1.Text, F.ComboBoxProtVerzeichnis.SelectedItem, F.ComboBoxFZPrototypen.SelectedItem})
+        Assert.Equal({"1003", "Z", "tlf818.wav", "Rettung", "rtw.e4p"}, {F.TextBoxFZNummer.Text, F.TextBoxLZL1.Text, F.ComboBoxSoSi.SelectedItem, F.ComboBoxProtVerzeichnis.SelectedItem, F.ComboBoxFZPrototypen.SelectedItem})
         Assert.Equal({&HFF, &HFE}, File.ReadAllBytes(Pfad_im_Mod(Spiel, "specs/wib_fz.xml")).Take(2).Select(Function(b) CInt(b)).ToArray)
         Assert.Equal("ZBBBABBBBBBBBBBBBBBBBBBBB", Wert_in(Wib_fz(Spiel), "FZLAD1003"))
         Assert.Equal("RTW 2", Wert_in(Wib_fz(Spiel), "FZKEN1003"))
+        Assert.Equal("AAAc00", Wert_in(Wib_fz(Spiel), "FZCOD1003"))
         Assert.Equal(4, F.ToolStripComboBox1.Items.Count)
     End Sub
 
@@ -71,6 +76,13 @@ Public Class FahrzeugTests
             Assert.NotNull(Wert_in(Datei, "FZKEN" & Nummer))
             Assert.Equal(Mit_Tor, Wert_in(Datei, "FZROL" & Nummer) IsNot Nothing)
             Assert.Equal(Mit_Tor, F.ComboBox9.Enabled)
+            Assert.True(F.ButtonNeuesFZAbb.Visible)
+            Assert.Equal(Color.Red, F.TextBoxFZCode1.BackColor)
+
+            F.ButtonNeuesFZAbb.PerformClick()
+            Assert.Equal("DLK 23", F.ComboBoxWibFZ.SelectedItem)
+            Assert.False(F.ButtonNeuesFZAbb.Visible)
+            Assert.NotEqual(Color.Red, F.ButtonNeu.BackColor)
         Next
     End Sub
 
