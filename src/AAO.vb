@@ -23,6 +23,9 @@ Module AAO
         Oberfläche.ComboBoxAAOS.Items.Clear() 'Combobox leeren
         Oberfläche.ComboBoxAAOTeam.Items.Clear() 'Combobox leeren
         Oberfläche.ComboBoxAnfahrt.Items.Clear() 'Combobox leeren
+        ' The number strings are emptied with their comboboxes, so a reload does not append to them.
+        EinheitString = Nothing : FW1String = Nothing : FW2String = Nothing : RDString = Nothing
+        SString = Nothing : PolString = Nothing : TeamString = Nothing
 
         ' Zug_lesen selects these entries by index, so their order must stay as it is.
         Oberfläche.ComboBoxAnfahrt.Items.Add("FEUER") 'Werte eintragen

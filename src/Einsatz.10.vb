@@ -5,7 +5,7 @@ Partial Module Einsatz
     ''' fp_Pfad_speichern, then saves the next parameter set. The file is loaded from and saved back
     ''' to the same path, so any node this method does not touch keeps the value it already had in
     ''' the file. All steps share one Try block. If any of them throws, the method stops without
-    ''' saving and without calling wb_parm_speichern.
+    ''' saving and without calling wb_parm_speichern, and logs the error.
     ''' </summary>
     Public Sub fp_parm_speichern()
 
@@ -513,7 +513,8 @@ Partial Module Einsatz
             wb_parm_speichern()
 
         Catch ex As Exception
-
+            Oberfläche.Logbox.Items.Add("Crash| Module Einsatz | fp_parm_speichern() | " & ex.Message)
+            Oberfläche.log()
         End Try
 
 

@@ -186,19 +186,18 @@ Module Fahrzeuge
 
 
         ' Everything up to the matching Catch shares one handler, so an exception skips every
-        ' later step in this block. For example, an empty fifth load box makes Asc throw and
-        ' leaves the gate and code boxes unfilled.
+        ' later step in this block.
         Try
             'FZ Beladung einlesen
             Dim Lad = FZLADUNG
             Dim LadLen As Integer = Len(Lad)
             Dim LadString As String = CStr(Lad)
-            Dim ChLadeBord(LadLen - 1)
+            Dim ChLadeBord(24)
 
             ' One character goes into each box, TextBoxLZL1 to TextBoxLZL25. Characters past the
-            ' 25th are not shown, and when the string is shorter the remaining boxes keep their
-            ' earlier text.
-            For LB = 0 To LadLen - 1
+            ' 25th are not shown, and when the string is shorter Mid gives "" for the remaining
+            ' boxes, so none keeps the previous vehicle's text.
+            For LB = 0 To 24
                 ChLadeBord(LB) = (Mid(LadString, LB + 1, 1))
 
                 If LB = 0 Then
@@ -285,8 +284,8 @@ Module Fahrzeuge
             Oberfläche.log()
 
             ' The fifth load character gives the tank as (code - 64) * 100 litres. "D" (68) gives
-            ' 400 L, while "@" (64) or anything below it gives no water.
-            If (Asc(Oberfläche.TextBoxLZL5.Text) - 64) * 100 > 0 Then
+            ' 400 L, while "@" (64), anything below it or an empty box gives no water.
+            If (Asc(Oberfläche.TextBoxLZL5.Text & "@") - 64) * 100 > 0 Then
                 Oberfläche.LabelTank.Text = "Tankinhalt = " & (Asc(Oberfläche.TextBoxLZL5.Text) - 64) * 100 & " L"
             Else
                 Oberfläche.LabelTank.Text = "FZ führt kein Wasser mit"
@@ -303,10 +302,18 @@ Module Fahrzeuge
                     Dim ToLString As String = CStr(ToL)
                     Dim ChTor(ToLLen - 1)
 
+                    ' All gate boxes start disabled on item 0, so none keeps the previous vehicle's
+                    ' state.
+                    For B = 9 To 33
+                        Dim Box As ComboBox = Oberfläche.Controls.Find("ComboBox" & B, True)(0)
+                        Box.Enabled = False
+                        Box.SelectedIndex = 0
+                    Next
+
                     ' Each character becomes the SelectedIndex of ComboBox9 to ComboBox33 in
                     ' order. A character that is not a valid index for its box throws, is ignored,
-                    ' and leaves that box as it was. Only boxes that received a character are
-                    ' enabled.
+                    ' and leaves that box disabled on item 0. Only boxes that received a character
+                    ' are enabled.
                     For LB = 0 To ToLLen - 1
                         Try
 
@@ -479,12 +486,12 @@ Module Fahrzeuge
             Dim FoCo = FZCODE
             Dim FoCoLen As Integer = Len(FoCo)
             Dim FoCoString As String = CStr(FoCo)
-            Dim ChFoCo(FoCoLen - 1)
+            Dim ChFoCo(5)
 
 
             ' The code is shown one character per box in TextBoxFZCode1 to TextBoxFZCode6, so only
-            ' the first six characters are used.
-            For LB = 0 To FoCoLen - 1
+            ' the first six characters are used. Boxes past a shorter code are emptied.
+            For LB = 0 To 5
                 ChFoCo(LB) = (Mid(FoCoString, LB + 1, 1))
 
                 If LB = 0 Then
@@ -602,8 +609,8 @@ Module Fahrzeuge
 
 
         ' Hex and CLng turn the character code back into the same number, so "c" gives 99. An
-        ' empty TextBoxFZCode4 makes Asc throw here, outside any Try.
-        Dim Faktor30 = Asc(Oberfläche.TextBoxFZCode4.Text)
+        ' empty TextBoxFZCode4 reads as "@", siren index 0.
+        Dim Faktor30 = Asc(Oberfläche.TextBoxFZCode4.Text & "@")
         Dim hexValue03 = Hex(Faktor30)
         Dim Faktor30Dez As Long = CLng("&H" & hexValue03)
 
@@ -907,7 +914,8 @@ Module Fahrzeuge
             FZ_einlesen()
             Oberfläche.ComboBoxWibFZ.SelectedIndex = FZAuswahl
         Catch ex As Exception
-            einzel_FZ_Speichern()
+            Oberfläche.Logbox.Items.Add("Crash| Module Fahrzeuge | einzel_FZ_Speichern() | " & ex.Message)
+            Oberfläche.log()
         End Try
     End Sub
 
@@ -1022,8 +1030,8 @@ Module Fahrzeuge
             Oberfläche.log()
             FZ_mit_Tor.Close()
         Catch ex As Exception
-            Neues_FZ()
-
+            Oberfläche.Logbox.Items.Add("Crash| Module Fahrzeuge | Neues_FZ() | " & ex.Message)
+            Oberfläche.log()
         End Try
     End Sub
 
@@ -1140,8 +1148,8 @@ Module Fahrzeuge
             Oberfläche.log()
             FZ_mit_Tor.Close()
         Catch ex As Exception
-            Neues_FZ_TOR()
-
+            Oberfläche.Logbox.Items.Add("Crash| Module Fahrzeuge | Neues_FZ_TOR() | " & ex.Message)
+            Oberfläche.log()
         End Try
     End Sub
 

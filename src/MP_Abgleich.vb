@@ -18,18 +18,19 @@ Partial Public Class MP_Abgleich
         ReDim Bytes(204800)
 
         Dim sSocket As New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.IP)
-        Dim myhost As IPHostEntry = Dns.GetHostEntry(Dns.GetHostName)
-        Dim myip As IPAddress = myhost.AddressList(0)
-        Dim sEndPoint As System.Net.IPEndPoint = New IPEndPoint(myip, 58282)
-        sSocket.Bind(sEndPoint)
-
         Try
+            ' The socket is IPv4, so the first IPv4 address of the host is bound.
+            Dim myhost As IPHostEntry = Dns.GetHostEntry(Dns.GetHostName)
+            Dim myip As IPAddress = myhost.AddressList.First(Function(a) a.AddressFamily = AddressFamily.InterNetwork)
+            Dim sEndPoint As System.Net.IPEndPoint = New IPEndPoint(myip, 58282)
+            sSocket.Bind(sEndPoint)
+
             ' Accept blocks until one peer connects; only that one connection is served before the
             ' socket closes.
             sSocket.Listen(0)
             Dim Antwort As Socket = sSocket.Accept
 
-            Bytes = ASCIIEncoding.ASCII.GetBytes(Text)
+            Bytes = Encoding.UTF8.GetBytes(Text)
             Antwort.Send(Bytes)
             Antwort.Close()
         Catch ex As Exception

@@ -123,10 +123,10 @@ Module cfg
 
             If name.Equals("a_musicvolume") Then
                 Musiklautstaerke1 = cfgeintrag.Attributes("value").InnerText
-                ' The file stores a dot as the decimal separator. The dot is swapped for a comma
-                ' so the implicit string-to-number conversion reads it under a comma-decimal
-                ' culture.
-                Musiklautstaerke1 = Replace(Musiklautstaerke1, ".", ",")
+                ' The file stores a dot as the decimal separator. The dot is swapped for the
+                ' culture's decimal separator so the implicit string-to-number conversion reads it
+                ' under any culture.
+                Musiklautstaerke1 = Replace(Musiklautstaerke1, ".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                 ' The value is scaled to millionths and then to a percentage, e.g. 0.75 -> 750000
                 ' -> "75". The log below shows the millionths value, not the percentage.
                 Musiklautstaerke2 = Musiklautstaerke1 * 1000000
@@ -146,7 +146,7 @@ Module cfg
             Dim name = cfgeintrag.Attributes("name").InnerText
             If name.Equals("a_videovolume") Then
                 Video1 = cfgeintrag.Attributes("value").InnerText
-                Video1 = Replace(Video1, ".", ",")
+                Video1 = Replace(Video1, ".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                 Video2 = Video1 * 1000000
                 Video2 = Math.Round(Video2, 0)
                 ' A value outside the combo's list, such as 37, is added first so that
@@ -167,7 +167,7 @@ Module cfg
             Dim name = cfgeintrag.Attributes("name").InnerText
             If name.Equals("a_3dvolume") Then
                 Effekt1 = cfgeintrag.Attributes("value").InnerText
-                Effekt1 = Replace(Effekt1, ".", ",")
+                Effekt1 = Replace(Effekt1, ".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                 Effekt2 = Effekt1 * 1000000
                 Effekt2 = Math.Round(Effekt2, 0)
                 If Not Oberfläche.ComboEffekt.Items.Contains((Math.Round(Effekt2 / 10000, 0)).ToString) Then
@@ -220,7 +220,7 @@ Module cfg
             Dim name = cfgeintrag.Attributes("name").InnerText
             If name.Equals("e4_gamma") Then
                 Helligkeit1 = cfgeintrag.Attributes("value").InnerText
-                Helligkeit1 = Replace(Helligkeit1, ".", ",")
+                Helligkeit1 = Replace(Helligkeit1, ".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                 Helligkeit2 = Helligkeit1 * 1000000
                 Helligkeit2 = Math.Round(Helligkeit2, 0)
                 ' Gamma is halved on top of the percentage scaling, e.g. 1.0 -> 1000000 -> 100 / 2
@@ -638,12 +638,15 @@ Module cfg
 
         '################################################warfog##################################################################################
 
-        fog_speicher.Load(Reg_Abfrage.Modpfadordner & "\Emitters\warfog.xml")
-        ' The // path sets every layer/Enabled at any depth to the same value. The read path looks
-        ' only at layer elements directly under the root.
-        For Each cfgeintrag As XmlNode In fog_speicher.SelectNodes("//layer/Enabled")
-            cfgeintrag.Attributes("Enabled").Value = Oberfläche.CheckBoxWarfog.CheckState
-        Next
-        fog_speicher.Save(Reg_Abfrage.Modpfadordner & "\Emitters\warfog.xml")
+        ' A mod without warfog.xml has the option hidden by cfg_entscheidung and nothing to save.
+        If File.Exists(Reg_Abfrage.Modpfadordner & "\Emitters\warfog.xml") Then
+            fog_speicher.Load(Reg_Abfrage.Modpfadordner & "\Emitters\warfog.xml")
+            ' The // path sets every layer/Enabled at any depth to the same value. The read path
+            ' looks only at layer elements directly under the root.
+            For Each cfgeintrag As XmlNode In fog_speicher.SelectNodes("//layer/Enabled")
+                cfgeintrag.Attributes("Enabled").Value = Oberfläche.CheckBoxWarfog.CheckState
+            Next
+            fog_speicher.Save(Reg_Abfrage.Modpfadordner & "\Emitters\warfog.xml")
+        End If
     End Sub
 End Module

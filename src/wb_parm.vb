@@ -124,7 +124,7 @@ Module wb_parm
                 ' Read as text. WIB_SPENDERNAME is a name, not a number, so it is not converted.
                 WM_FANa = (From t18_1 As XElement In eg.Elements("string") Where t18_1.@name = "WIB_SPENDERNAME" Select t18_1).Value
                 global_Speed_Faktora = (From t27_1 As XElement In eg.Elements("string") Where t27_1.@name = "FZSPEED" Select t27_1).Value
-                Oberfläche.ComboBox8.SelectedItem = (From t27_1 As XElement In eg.Elements("string") Where t27_1.@name = "FZSPEED" Select t27_1).Value
+                If i = 0 Then Oberfläche.ComboBox8.SelectedItem = (From t27_1 As XElement In eg.Elements("string") Where t27_1.@name = "FZSPEED" Select t27_1).Value
 
                 ' FZLADFIX is kept per file but is never written back by wb_parm_speichern.
                 FZLADFIXa = (From t28_1 As XElement In eg.Elements("string") Where t28_1.@name = "FZLADFIX" Select t28_1).Value
@@ -635,10 +635,6 @@ Module wb_parm
         ziel = wb_parm_pfad_speichern
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | der Pfad " & ziel)
         Oberfläche.log()
-        ' Opening the writer replaces the target's content at once. The file gets its new content
-        ' only at the Write below.
-        Dim writer1 As New IO.StreamWriter(ziel)
-
         ' Setting Value changes only the first element with this name. If the key is missing,
         ' nothing is written and no error is raised.
         Dim fmsEintrag As IEnumerable(Of XElement) = From t18_1 As XElement In eg.Elements("string") Where t18_1.@name = "DOC_FMS" Select t18_1
@@ -752,8 +748,10 @@ Module wb_parm
         eventEintrag.Value = CStr(Oberfläche.MenuTextBoxEvent.Text)
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | WEMEVENT " & eventEintrag.Value)
         Oberfläche.log()
-        ' Write calls eg.ToString, which gives the indented element text without an XML
-        ' declaration.
+        ' Opening the writer replaces the target's content at once, so it is opened only after
+        ' every edit above has succeeded. Write calls eg.ToString, which gives the indented element
+        ' text without an XML declaration.
+        Dim writer1 As New IO.StreamWriter(ziel)
         writer1.Write(eg)                                                'Speichert
         writer1.Close()
         MsgBox("Einstellungen gespeichert")

@@ -47,6 +47,7 @@ Module wibmap
             Next
             sr.Close()
         Catch ex As Exception
+            If sr IsNot Nothing Then sr.Close()
         End Try
 
         Try
@@ -73,6 +74,8 @@ Module wibmap
             mappath = modpfadordner & "\specs\wibmap.xml"
             sr = New StreamReader(mappath, System.Text.Encoding.GetEncoding("UTF-16"))
             wib_map = XElement.Load(sr)
+            ' Closed here, because sr is reused for wib_fz.xml in the loop below.
+            sr.Close()
 
             For Nr1001 As Integer = 1001 To 1500
                 Dim MAP_Fz1001_A = From i In wib_map.Elements("string") Where i.@name = ("MPFZG" & Nr1001) Select i
@@ -125,6 +128,7 @@ Module wibmap
             Next
             sr.Close()
         Catch ex As Exception
+            If sr IsNot Nothing Then sr.Close()
         End Try
     End Sub
 
@@ -149,6 +153,7 @@ Module wibmap
 
             sr.Close()
         Catch ex As Exception
+            If sr IsNot Nothing Then sr.Close()
         End Try
 
     End Sub

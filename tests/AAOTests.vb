@@ -25,11 +25,23 @@ Public Class AAOTests
             F.ComboBoxAAOEinheiten.SelectedItem = Zug.Item1
             Assert.Equal(Zug.Item2, F.ComboBoxAnfahrt.SelectedItem)
         Next
+
+        ' Nach dem Ändern der Einheitendatei neu geladen: der erste Zug gehört zur ersten Nummer.
+        Dim Einheitendatei = Path.Combine(Application.StartupPath, "wib_AAO.xml")
+        Dim Inhalt = File.ReadAllText(Einheitendatei)
+        Try
+            File.WriteAllText(Einheitendatei, Inhalt.Replace("<string name=""Zuege_100"">Löschzug</string>", ""))
+            F.ComboBoxModName.SelectedIndex = 1
+            F.ComboBoxAAOEinheiten.SelectedItem = "Demonstration"
+            Assert.Equal("HF720B12", F.LabelZUG.Text)
+        Finally
+            File.WriteAllText(Einheitendatei, Inhalt)
+        End Try
     End Sub
 
     <Fact>
     Public Sub Verzoegerung_ist_MAPIT_mal_MAPVZ1001_und_Listen_wachsen_beim_Neuladen_nicht()
-        Spiel_kopieren()
+        Dim Spiel = Spiel_kopieren()
         Dim F = Starten()
         F.TabControl1.SelectedTab = F.TabPageMap
         Assert.Equal({"A=Innenstadt", "B=Landstrasse", "C=Hafengebiet"}, F.ComboBox3.Items.Cast(Of String).ToArray)
@@ -41,5 +53,8 @@ Public Class AAOTests
 
         F.ComboBoxModName.SelectedIndex = 1
         Assert.Equal({3, 3}, {F.ComboBox3.Items.Count, F.ComboBox7.Items.Count})
+        ' Nach dem Lesen hält kein Leser die Map-Datei offen.
+        Using New FileStream(Pfad_im_Mod(Spiel, "specs/wibmap.xml"), FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+        End Using
     End Sub
 End Class

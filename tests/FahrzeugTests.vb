@@ -32,6 +32,18 @@ Public Class FahrzeugTests
 
         Fahrzeug_zeigen(Spiel, "RTW 1")
         Assert.Equal({"Tankinhalt = 100 L", "rtwbb.wav", "Rettung"}, {F.LabelTank.Text, F.ComboBoxSoSi.SelectedItem, F.ComboBoxProtVerzeichnis.SelectedItem})
+
+        ' Kürzere Ladung, Code und Tore als beim vorigen Fahrzeug, "x" ist kein Tor.
+        Dim Datei = Wib_fz(Spiel)
+        For Each Eintrag In {("FZLAD1003", "BBBBA"), ("FZCOD1003", "AAAH0"), ("FZROL1003", "1x")}
+            Datei.Elements("string").Single(Function(e) e.@name = Eintrag.Item1).Value = Eintrag.Item2
+        Next
+        File.WriteAllText(Pfad_im_Mod(Spiel, "specs/wib_fz.xml"), Datei.ToString, System.Text.Encoding.Unicode)
+        Fahrzeug_zeigen(Spiel, "LF 20 Wache 1")
+        Fahrzeug_zeigen(Spiel, "RTW 1")
+        Assert.Equal({"A", "", "", "0", ""}, {F.TextBoxLZL5.Text, F.TextBoxLZL6.Text, F.TextBoxLZL25.Text, F.TextBoxFZCode5.Text, F.TextBoxFZCode6.Text})
+        Assert.Equal({True, False, False}, {F.ComboBox9.Enabled, F.ComboBox10.Enabled, F.ComboBox33.Enabled})
+        Assert.Equal({1, 0, 0}, {F.ComboBox9.SelectedIndex, F.ComboBox10.SelectedIndex, F.ComboBox33.SelectedIndex})
     End Sub
 
     <Fact>
@@ -56,6 +68,11 @@ Public Class FahrzeugTests
         Assert.Equal("RTW 2", Wert_in(Wib_fz(Spiel), "FZKEN1003"))
         Assert.Equal("AAAc00", Wert_in(Wib_fz(Spiel), "FZCOD1003"))
         Assert.Equal(4, F.ToolStripComboBox1.Items.Count)
+
+        ' Ohne specs-Ordner schlägt das Speichern einmal fehl und steht im Log.
+        Directory.Delete(Path.GetDirectoryName(Pfad_im_Mod(Spiel, "specs/wib_fz.xml")), True)
+        F.ButtonFZSpeichern.PerformClick()
+        Assert.Single(F.Logbox.Items.Cast(Of String), Function(z) z.StartsWith("Crash| Module Fahrzeuge | einzel_FZ_Speichern"))
     End Sub
 
     <Fact>
@@ -84,6 +101,18 @@ Public Class FahrzeugTests
             Assert.False(F.ButtonNeuesFZAbb.Visible)
             Assert.NotEqual(Color.Red, F.ButtonNeu.BackColor)
         Next
+
+        ' Ohne FZKEN1001 gibt es keinen Platz für das neue Fahrzeug: je ein Eintrag im Log.
+        File.WriteAllText(Pfad_im_Mod(Spiel, "specs/wib_fz.xml"), "<strings />", System.Text.Encoding.Unicode)
+        Dim Fenster = Configurator_8.My.MyProject.Forms.Oberfläche
+        Fenster.ComboBoxModName.SelectedIndex = 1
+        For Each Mit_Tor In {False, True}
+            Fenster.ButtonNeu.PerformClick()
+            Dim Dialog = Configurator_8.My.MyProject.Forms.FZ_mit_Tor
+            Mit_Meldungen(AddressOf (If(Mit_Tor, Dialog.ButtonMitTor, Dialog.ButtonOhneTor)).PerformClick)
+            Dialog.Close()
+        Next
+        Assert.Equal(2, Fenster.Logbox.Items.Cast(Of String).Count(Function(z) z.StartsWith("Crash| Module Fahrzeuge | Neues_FZ")))
     End Sub
 
     Private Function Wert_in(ByVal Datei As XElement, ByVal Name As String) As String

@@ -22,6 +22,16 @@ Public Class ModLadenTests
 
         F.ComboBoxModName.SelectedIndex = 1
         Assert.Equal(5, F.ComboBoxMAP.Items.Count)
+
+        ' Unter einer Kultur mit Dezimalpunkt zeigen die Regler dieselben Prozente.
+        Dim Kultur = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+            F = Starten()
+            Assert.Equal({"75", "50", "80", "50"}, {F.ComboMusik.SelectedItem, F.ComboVideo.SelectedItem, F.ComboEffekt.SelectedItem, F.ComboBox5.SelectedItem})
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Kultur
+        End Try
     End Sub
 
     <Fact>

@@ -30,6 +30,22 @@ Public Class ParameterTests
     End Sub
 
     <Fact>
+    Public Sub Fehler_beim_Speichern_steht_im_Log_und_wb_parm_bleibt_ganz()
+        Dim Spiel = Spiel_kopieren()
+        Dim Parameter = Pfad_im_Mod(Spiel, "specs/wb_parm.xml")
+        ' 115 steht nicht in der Liste der Geschwindigkeiten, darum ist keine gewählt.
+        File.WriteAllText(Parameter, File.ReadAllText(Parameter).Replace("<string name=""FZSPEED"">110</string>", "<string name=""FZSPEED"">115</string>"))
+        Dim Inhalt = File.ReadAllText(Parameter)
+        Dim F = Starten()
+        F.TabControl1.SelectedTab = F.TabPageFreeplay
+
+        Mit_Meldungen(AddressOf F.ButtonParmSpeichern.PerformClick)
+
+        Assert.Contains(F.Logbox.Items.Cast(Of String), Function(z) z.StartsWith("Crash| Module Einsatz | fp_parm_speichern"))
+        Assert.Equal(Inhalt, File.ReadAllText(Parameter))
+    End Sub
+
+    <Fact>
     Public Sub Vorgaben_STD_und_eSTD_zeigen_die_Werte_ihrer_Dateien()
         Dim Spiel = Spiel_kopieren()
         Dim F = Starten()

@@ -34,6 +34,14 @@ Public Class SpieleinstellungenTests
                      {F.ComboMusik.SelectedItem, F.ComboVideo.SelectedItem, F.ComboBox5.SelectedItem, F.ComboBoxAufloesung.SelectedItem, F.TextBoxAufloesungX.Text, F.TextBoxAufloesungY.Text, F.ComboBoxFarbtiefe.SelectedItem})
         Assert.Equal(1, F.ComboBoxDetails.SelectedIndex)
         Assert.False(F.CheckBoxBodenschatten.Checked Or F.CheckBoxObjektschatten.Checked Or F.CheckBoxTooltips.Checked Or F.CheckBoxWarfog.Checked)
+
+        ' Ein Mod ohne warfog.xml: die Spieleinstellungen werden trotzdem gespeichert.
+        File.Delete(Pfad_im_Mod(Spiel, "Emitters/warfog.xml"))
+        F = Starten()
+        F.ComboMusik.SelectedItem = "60"
+        F.ButtonCfgSpeichern.PerformClick()
+        Assert.Equal("0.6", Cfg_Wert(Spiel, "a_musicvolume"))
+        Assert.False(File.Exists(Pfad_im_Mod(Spiel, "Emitters/warfog.xml")))
     End Sub
 
     <Fact>
