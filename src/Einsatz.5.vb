@@ -346,7 +346,8 @@ Partial Module Einsatz
             End If
 
         Catch ex As Exception
-
+            Oberfläche.Logbox.Items.Add("Crash| Module fp_parm_lesen | fp_parm_eintragen_STD_RD | " & ex.Message)
+            Oberfläche.log()
         End Try
 
         ' The call sits after the Try, so the next group is filled even if a medical value

@@ -364,10 +364,10 @@ Partial Module Einsatz
                 Oberfläche.CheckBoxRD6.CheckState = 1
             End If
         Catch ex As Exception
-
+            Oberfläche.Logbox.Items.Add("Crash| Module fp_parm_lesen | fp_parm_eintragen_eSTD_RD | " & ex.Message)
+            Oberfläche.log()
         End Try
-        ' Errors in the ambulance group are caught without any log entry; this next group is still
-        ' filled either way.
+        ' Errors in the ambulance group are logged; this next group is still filled either way.
         fp_parm_eintragen_eSTD_POL()
     End Sub
 End Module

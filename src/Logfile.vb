@@ -9,9 +9,8 @@ Public Class Logfile
         Dim rng As Long = 0
         Dim gesamt = File.ReadAllText(Application.StartupPath + "\Log.log")
 
-        ' vbCrLf is passed to Split as a single character, so only CR separates; rng is CR count
-        ' plus one, e.g. two CRLF-ended lines give 3.
-        For Each line As String In gesamt.Split(vbCrLf)
+        ' Split on the whole CRLF without empty entries, so two CRLF-ended lines give 2.
+        For Each line As String In gesamt.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
             rng += 1
         Next
         LabelLogZeilen.Text = "Der Logfile enthält " & rng & " Zeilen"
@@ -41,16 +40,14 @@ Public Class Logfile
         ListView1.Items.Clear()
         Dim rng As Long = 0
         Dim gesamt = File.ReadAllText(Application.StartupPath + "\Log.log")
-        For Each line As String In gesamt.Split(vbCrLf)
+        For Each line As String In gesamt.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
             rng += 1
         Next
         LabelLogZeilen.Text = "Der Logfile enthält " & rng & " Zeilen"
         LabelLogPfad.Text = "Pfad zum Logfile: " + Application.StartupPath + "\Log.log"
         Dim str() As String = File.ReadAllLines(Application.StartupPath + "\Log.log")
         Dim item As Windows.Forms.ListViewItem
-        ' The row is added before the Try, so indexes past the file's end still show a numbered
-        ' row without text.
-        For i As Integer = 0 To rng
+        For i As Integer = 0 To rng - 1
             item = Me.ListView1.Items.Add("Zeile : " & i)
             Try
                 item.SubItems.Add(str(i))
@@ -63,14 +60,14 @@ Public Class Logfile
         ListView1.Items.Clear()
         Dim rng As Long = 0
         Dim gesamt = File.ReadAllText(Application.StartupPath + "\Log.log")
-        For Each line As String In gesamt.Split(vbCrLf)
+        For Each line As String In gesamt.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
             rng += 1
         Next
         LabelLogZeilen.Text = "Der Logfile enthält " & rng & " Zeilen"
         LabelLogPfad.Text = "Pfad zum Logfile: " + Application.StartupPath + "\Log.log"
         Dim str() As String = File.ReadAllLines(Application.StartupPath + "\Log.log")
         Dim item As Windows.Forms.ListViewItem
-        For i As Integer = 0 To rng
+        For i As Integer = 0 To rng - 1
             item = Me.ListView1.Items.Add("Zeile : " & i)
             Try
                 item.SubItems.Add(str(i))
@@ -78,7 +75,8 @@ Public Class Logfile
             End Try
             item = Nothing
         Next
-        ' rng is at least 1, so the loop adds a row and Count - 1 is never negative.
+        ' The main window has logged before this window opens, so the loop adds a row and
+        ' Count - 1 is never negative.
         ListView1.Items.Item(ListView1.Items.Count - 1).Selected = True
         ListView1.Select()
     End Sub
