@@ -92,44 +92,44 @@ Module wb_parm
                 ' missing. Converting to Integer turns "15" into 15 and Nothing into 0.
                 ' Non-numeric text throws, which skips every later key of this file, and those
                 ' fields keep the previous file's numbers.
-                Mission100a = (From t1_1 As XElement In eg.Elements("string") Where t1_1.@name = "DOC_MISSION100" Select t1_1).Value
-                Mission101a = (From t2_1 As XElement In eg.Elements("string") Where t2_1.@name = "DOC_MISSION101" Select t2_1).Value
-                Mission102a = (From t3_1 As XElement In eg.Elements("string") Where t3_1.@name = "DOC_MISSION102" Select t3_1).Value
-                Mission103a = (From t4_1 As XElement In eg.Elements("string") Where t4_1.@name = "DOC_MISSION103" Select t4_1).Value
-                Mission104a = (From t5_1 As XElement In eg.Elements("string") Where t5_1.@name = "DOC_MISSION104" Select t5_1).Value
-                Mission105a = (From t6_1 As XElement In eg.Elements("string") Where t6_1.@name = "DOC_MISSION105" Select t6_1).Value
+                Mission100a = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION100" Select Eintrag).Value
+                Mission101a = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION101" Select Eintrag).Value
+                Mission102a = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION102" Select Eintrag).Value
+                Mission103a = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION103" Select Eintrag).Value
+                Mission104a = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION104" Select Eintrag).Value
+                Mission105a = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION105" Select Eintrag).Value
 
-                Mission106a = (From t7_1 As XElement In eg.Elements("string") Where t7_1.@name = "DOC_MISSION106" Select t7_1).Value
-                Mission107a = (From t8_1 As XElement In eg.Elements("string") Where t8_1.@name = "DOC_MISSION107" Select t8_1).Value
-                Mission108a = (From t9_1 As XElement In eg.Elements("string") Where t9_1.@name = "DOC_MISSION108" Select t9_1).Value
-                Mission109a = (From t10_1 As XElement In eg.Elements("string") Where t10_1.@name = "DOC_MISSION109" Select t10_1).Value
+                Mission106a = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION106" Select Eintrag).Value
+                Mission107a = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION107" Select Eintrag).Value
+                Mission108a = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION108" Select Eintrag).Value
+                Mission109a = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION109" Select Eintrag).Value
 
-                Mission110a = (From t11_1 As XElement In eg.Elements("string") Where t11_1.@name = "DOC_MISSION110" Select t11_1).Value
-                Mission111a = (From t12_1 As XElement In eg.Elements("string") Where t12_1.@name = "DOC_MISSION111" Select t12_1).Value
-                Mission112a = (From t13_1 As XElement In eg.Elements("string") Where t13_1.@name = "DOC_MISSION112" Select t13_1).Value
-                Mission113a = (From t14_1 As XElement In eg.Elements("string") Where t14_1.@name = "DOC_MISSION113" Select t14_1).Value
-                Mission114a = (From t15_1 As XElement In eg.Elements("string") Where t15_1.@name = "DOC_MISSION114" Select t15_1).Value
+                Mission110a = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION110" Select Eintrag).Value
+                Mission111a = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION111" Select Eintrag).Value
+                Mission112a = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION112" Select Eintrag).Value
+                Mission113a = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION113" Select Eintrag).Value
+                Mission114a = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION114" Select Eintrag).Value
 
-                Mission200a = (From t17_1 As XElement In eg.Elements("string") Where t17_1.@name = "DOC_MISSION200" Select t17_1).Value
+                Mission200a = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION200" Select Eintrag).Value
                 ' The fields are Integers, so this compares numbers. spenderkeyJA is set here but
                 ' never cleared in this module, so a match in any of the three files keeps it. Its
                 ' value is what saving writes to DOC_MISSION200.
-                If Mission200a = CStr("54507") Then spenderkeyJA = "54507"
+                If Mission200a = "54507" Then spenderkeyJA = "54507"
 
-                FMSa = (From t18_1 As XElement In eg.Elements("string") Where t18_1.@name = "DOC_FMS" Select t18_1).Value
-                FAEa = (From t19_1 As XElement In eg.Elements("string") Where t19_1.@name = "DOC_FAE" Select t19_1).Value
-                CAMa = (From t20_1 As XElement In eg.Elements("string") Where t20_1.@name = "DOC_WIBCAM" Select t20_1).Value
-                SNOWa = (From t20_2 As XElement In eg.Elements("string") Where t20_2.@name = "DOC_SNOW" Select t20_2).Value
-                Countera = (From t21_1 As XElement In eg.Elements("string") Where t21_1.@name = "DOC_COUNTER" Select t21_1).Value
+                FMSa = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_FMS" Select Eintrag).Value
+                FAEa = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_FAE" Select Eintrag).Value
+                CAMa = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_WIBCAM" Select Eintrag).Value
+                SNOWa = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_SNOW" Select Eintrag).Value
+                Countera = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_COUNTER" Select Eintrag).Value
                 ' Read as text. WIB_SPENDERNAME is a name, not a number, so it is not converted.
-                WM_FANa = (From t18_1 As XElement In eg.Elements("string") Where t18_1.@name = "WIB_SPENDERNAME" Select t18_1).Value
-                global_Speed_Faktora = (From t27_1 As XElement In eg.Elements("string") Where t27_1.@name = "FZSPEED" Select t27_1).Value
-                If i = 0 Then Oberfläche.ComboBox8.SelectedItem = (From t27_1 As XElement In eg.Elements("string") Where t27_1.@name = "FZSPEED" Select t27_1).Value
+                WM_FANa = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "WIB_SPENDERNAME" Select Eintrag).Value
+                global_Speed_Faktora = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "FZSPEED" Select Eintrag).Value
+                If i = 0 Then Oberfläche.ComboBox8.SelectedItem = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "FZSPEED" Select Eintrag).Value
 
                 ' FZLADFIX is kept per file but is never written back by wb_parm_speichern.
-                FZLADFIXa = (From t28_1 As XElement In eg.Elements("string") Where t28_1.@name = "FZLADFIX" Select t28_1).Value
+                FZLADFIXa = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "FZLADFIX" Select Eintrag).Value
 
-                Eventa = (From t26_1 As XElement In eg.Elements("string") Where t26_1.@name = "WEMEVENT" Select t26_1).Value
+                Eventa = (From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "WEMEVENT" Select Eintrag).Value
             Catch ex As Exception
                 Oberfläche.Logbox.Items.Add("Crash| Module wb_parm | wb_parm_Dateien_lesen | " & ex.Message)
                 Oberfläche.log()
@@ -637,104 +637,104 @@ Module wb_parm
         Oberfläche.log()
         ' Setting Value changes only the first element with this name. If the key is missing,
         ' nothing is written and no error is raised.
-        Dim fmsEintrag As IEnumerable(Of XElement) = From t18_1 As XElement In eg.Elements("string") Where t18_1.@name = "DOC_FMS" Select t18_1
+        Dim fmsEintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_FMS" Select Eintrag
         ' CStr of the enum gives its number, e.g. Checked becomes "1". That is the form the reader
         ' converts back to an Integer.
-        fmsEintrag.Value = CStr(CStr(Oberfläche.CheckBoxFMS.CheckState))
+        fmsEintrag.Value = CStr(Oberfläche.CheckBoxFMS.CheckState)
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_FMS " & fmsEintrag.Value)
         Oberfläche.log()
-        Dim faeEintrag As IEnumerable(Of XElement) = From t19_1 As XElement In eg.Elements("string") Where t19_1.@name = "DOC_FAE" Select t19_1
-        faeEintrag.Value = CStr(CStr(Oberfläche.CheckBoxFAE.CheckState))
+        Dim faeEintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_FAE" Select Eintrag
+        faeEintrag.Value = CStr(Oberfläche.CheckBoxFAE.CheckState)
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_FAE " & faeEintrag.Value)
         Oberfläche.log()
-        Dim camEintrag As IEnumerable(Of XElement) = From t20_1 As XElement In eg.Elements("string") Where t20_1.@name = "DOC_WIBCAM" Select t20_1
-        camEintrag.Value = CStr(CStr(Oberfläche.CheckBoxCAM.CheckState))
+        Dim camEintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_WIBCAM" Select Eintrag
+        camEintrag.Value = CStr(Oberfläche.CheckBoxCAM.CheckState)
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_WIBCAM " & camEintrag.Value)
         Oberfläche.log()
-        Dim snowEintrag As IEnumerable(Of XElement) = From t20_2 As XElement In eg.Elements("string") Where t20_2.@name = "DOC_SNOW" Select t20_2
-        snowEintrag.Value = CStr(CStr(Oberfläche.CheckBoxSNOW.CheckState))
+        Dim snowEintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_SNOW" Select Eintrag
+        snowEintrag.Value = CStr(Oberfläche.CheckBoxSNOW.CheckState)
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_SNOW " & snowEintrag.Value)
         Oberfläche.log()
-        Dim counterEintrag As IEnumerable(Of XElement) = From t21_1 As XElement In eg.Elements("string") Where t21_1.@name = "DOC_COUNTER" Select t21_1
+        Dim counterEintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_COUNTER" Select Eintrag
         ' -1 is written when no counter entry is selected.
         counterEintrag.Value = CStr(Oberfläche.ComboBoxCounter.SelectedIndex)
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_COUNTER " & counterEintrag.Value)
         Oberfläche.log()
-        Dim mission100Eintrag As IEnumerable(Of XElement) = From t1_1 As XElement In eg.Elements("string") Where t1_1.@name = "DOC_MISSION100" Select t1_1
+        Dim mission100Eintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION100" Select Eintrag
         ' The text is written as typed. Anything that is not a whole number makes this key, and
         ' all keys read after it, fail on the next load.
-        mission100Eintrag.Value = CStr(Oberfläche.TextBox100.Text)
+        mission100Eintrag.Value = Oberfläche.TextBox100.Text
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_MISSION100 " & mission100Eintrag.Value)
         Oberfläche.log()
-        Dim mission101Eintrag As IEnumerable(Of XElement) = From t2_1 As XElement In eg.Elements("string") Where t2_1.@name = "DOC_MISSION101" Select t2_1
-        mission101Eintrag.Value = CStr(Oberfläche.TextBox101.Text)
+        Dim mission101Eintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION101" Select Eintrag
+        mission101Eintrag.Value = Oberfläche.TextBox101.Text
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_MISSION101 " & mission101Eintrag.Value)
         Oberfläche.log()
-        Dim mission102Eintrag As IEnumerable(Of XElement) = From t3_1 As XElement In eg.Elements("string") Where t3_1.@name = "DOC_MISSION102" Select t3_1
-        mission102Eintrag.Value = CStr(Oberfläche.TextBox102.Text)
+        Dim mission102Eintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION102" Select Eintrag
+        mission102Eintrag.Value = Oberfläche.TextBox102.Text
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_MISSION102 " & mission102Eintrag.Value)
         Oberfläche.log()
-        Dim mission103Eintrag As IEnumerable(Of XElement) = From t4_1 As XElement In eg.Elements("string") Where t4_1.@name = "DOC_MISSION103" Select t4_1
-        mission103Eintrag.Value = CStr(Oberfläche.TextBox103.Text)
+        Dim mission103Eintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION103" Select Eintrag
+        mission103Eintrag.Value = Oberfläche.TextBox103.Text
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_MISSION103 " & mission103Eintrag.Value)
         Oberfläche.log()
-        Dim mission104Eintrag As IEnumerable(Of XElement) = From t5_1 As XElement In eg.Elements("string") Where t5_1.@name = "DOC_MISSION104" Select t5_1
-        mission104Eintrag.Value = CStr(Oberfläche.TextBox104.Text)
+        Dim mission104Eintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION104" Select Eintrag
+        mission104Eintrag.Value = Oberfläche.TextBox104.Text
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_MISSION104 " & mission104Eintrag.Value)
         Oberfläche.log()
-        Dim mission105Eintrag As IEnumerable(Of XElement) = From t6_1 As XElement In eg.Elements("string") Where t6_1.@name = "DOC_MISSION105" Select t6_1
-        mission105Eintrag.Value = CStr(Oberfläche.TextBox105.Text)
+        Dim mission105Eintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION105" Select Eintrag
+        mission105Eintrag.Value = Oberfläche.TextBox105.Text
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_MISSION105 " & mission105Eintrag.Value)
         Oberfläche.log()
-        Dim mission106Eintrag As IEnumerable(Of XElement) = From t7_1 As XElement In eg.Elements("string") Where t7_1.@name = "DOC_MISSION106" Select t7_1
-        mission106Eintrag.Value = CStr(Oberfläche.TextBox106.Text)
+        Dim mission106Eintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION106" Select Eintrag
+        mission106Eintrag.Value = Oberfläche.TextBox106.Text
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_MISSION106 " & mission106Eintrag.Value)
         Oberfläche.log()
-        Dim mission107Eintrag As IEnumerable(Of XElement) = From t8_1 As XElement In eg.Elements("string") Where t8_1.@name = "DOC_MISSION107" Select t8_1
-        mission107Eintrag.Value = CStr(Oberfläche.TextBox107.Text)
+        Dim mission107Eintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION107" Select Eintrag
+        mission107Eintrag.Value = Oberfläche.TextBox107.Text
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_MISSION107 " & mission107Eintrag.Value)
         Oberfläche.log()
-        Dim mission108Eintrag As IEnumerable(Of XElement) = From t9_1 As XElement In eg.Elements("string") Where t9_1.@name = "DOC_MISSION108" Select t9_1
-        mission108Eintrag.Value = CStr(Oberfläche.TextBox108.Text)
+        Dim mission108Eintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION108" Select Eintrag
+        mission108Eintrag.Value = Oberfläche.TextBox108.Text
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_MISSION108 " & mission108Eintrag.Value)
         Oberfläche.log()
-        Dim mission109Eintrag As IEnumerable(Of XElement) = From t10_1 As XElement In eg.Elements("string") Where t10_1.@name = "DOC_MISSION109" Select t10_1
-        mission109Eintrag.Value = CStr(Oberfläche.TextBox109.Text)
+        Dim mission109Eintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION109" Select Eintrag
+        mission109Eintrag.Value = Oberfläche.TextBox109.Text
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_MISSION109 " & mission109Eintrag.Value)
         Oberfläche.log()
-        Dim mission110Eintrag As IEnumerable(Of XElement) = From t11_1 As XElement In eg.Elements("string") Where t11_1.@name = "DOC_MISSION110" Select t11_1
-        mission110Eintrag.Value = CStr(Oberfläche.TextBox110.Text)
+        Dim mission110Eintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION110" Select Eintrag
+        mission110Eintrag.Value = Oberfläche.TextBox110.Text
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_MISSION110 " & mission110Eintrag.Value)
         Oberfläche.log()
-        Dim mission111Eintrag As IEnumerable(Of XElement) = From t12_1 As XElement In eg.Elements("string") Where t12_1.@name = "DOC_MISSION111" Select t12_1
-        mission111Eintrag.Value = CStr(Oberfläche.TextBox111.Text)
+        Dim mission111Eintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION111" Select Eintrag
+        mission111Eintrag.Value = Oberfläche.TextBox111.Text
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_MISSION111 " & mission111Eintrag.Value)
         Oberfläche.log()
-        Dim mission112Eintrag As IEnumerable(Of XElement) = From t13_1 As XElement In eg.Elements("string") Where t13_1.@name = "DOC_MISSION112" Select t13_1
-        mission112Eintrag.Value = CStr(Oberfläche.TextBox112.Text)
+        Dim mission112Eintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION112" Select Eintrag
+        mission112Eintrag.Value = Oberfläche.TextBox112.Text
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_MISSION112 " & mission112Eintrag.Value)
         Oberfläche.log()
-        Dim mission113Eintrag As IEnumerable(Of XElement) = From t14_1 As XElement In eg.Elements("string") Where t14_1.@name = "DOC_MISSION113" Select t14_1
-        mission113Eintrag.Value = CStr(Oberfläche.TextBox113.Text)
+        Dim mission113Eintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION113" Select Eintrag
+        mission113Eintrag.Value = Oberfläche.TextBox113.Text
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_MISSION113 " & mission113Eintrag.Value)
         Oberfläche.log()
-        Dim mission114Eintrag As IEnumerable(Of XElement) = From t15_1 As XElement In eg.Elements("string") Where t15_1.@name = "DOC_MISSION114" Select t15_1
-        mission114Eintrag.Value = CStr(Oberfläche.TextBox114.Text)
+        Dim mission114Eintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION114" Select Eintrag
+        mission114Eintrag.Value = Oberfläche.TextBox114.Text
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_MISSION114 " & mission114Eintrag.Value)
         Oberfläche.log()
-        Dim mission200Eintrag As IEnumerable(Of XElement) = From T17_1 As XElement In eg.Elements("string") Where T17_1.@name = "DOC_MISSION200" Select T17_1
+        Dim mission200Eintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "DOC_MISSION200" Select Eintrag
         ' DOC_MISSION200 is not taken from the form. It is set from spenderkeyJA, which only the
         ' read in wb_parm_lesen assigns; without it 0 is written, which the read converts back.
         mission200Eintrag.Value = CStr(Val(spenderkeyJA))
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | DOC_MISSION200 " & mission200Eintrag.Value)
         Oberfläche.log()
 
-        Dim speedEintrag As IEnumerable(Of XElement) = From t27_1 As XElement In eg.Elements("string") Where t27_1.@name = "FZSPEED" Select t27_1
+        Dim speedEintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "FZSPEED" Select Eintrag
         speedEintrag.Value = CStr(Oberfläche.ComboBox8.SelectedItem)
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | FZSPEED " & speedEintrag.Value)
         Oberfläche.log()
 
-        Dim spenderEintrag As IEnumerable(Of XElement) = From t18_1 As XElement In eg.Elements("string") Where t18_1.@name = "WIB_SPENDERNAME" Select t18_1
+        Dim spenderEintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "WIB_SPENDERNAME" Select Eintrag
         ' With no sponsor selected, the name from the standard file is written instead.
         If Oberfläche.ComboBoxSpender.SelectedItem = Nothing Then
             spenderEintrag.Value = WM_FAN_STD
@@ -744,8 +744,8 @@ Module wb_parm
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | WIB_SPENDERNAME " & spenderEintrag.Value)
         Oberfläche.log()
 
-        Dim eventEintrag As IEnumerable(Of XElement) = From t26_1 As XElement In eg.Elements("string") Where t26_1.@name = "WEMEVENT" Select t26_1
-        eventEintrag.Value = CStr(Oberfläche.MenuTextBoxEvent.Text)
+        Dim eventEintrag As IEnumerable(Of XElement) = From Eintrag As XElement In eg.Elements("string") Where Eintrag.@name = "WEMEVENT" Select Eintrag
+        eventEintrag.Value = Oberfläche.MenuTextBoxEvent.Text
         Oberfläche.Logbox.Items.Add("--> Verarbeiten der wb_parm_speichern Module WB_PARM | WEMEVENT " & eventEintrag.Value)
         Oberfläche.log()
         ' Opening the writer replaces the target's content at once, so it is opened only after
