@@ -33,10 +33,10 @@ Partial Module Einsatz
             ' Nothing also counts as 0 here. A value that cannot be read as a number throws, and
             ' the fields after it in this group are left as they were.
             If Vogelgrippe_STD = 0 Then
-                Oberfläche.CheckBoxSonstige1.CheckState = 0
+                Oberfläche.CheckBoxSonstige1.CheckState = CheckState.Unchecked
 
             Else
-                Oberfläche.CheckBoxSonstige1.CheckState = 1
+                Oberfläche.CheckBoxSonstige1.CheckState = CheckState.Checked
             End If
 
 
@@ -51,10 +51,10 @@ Partial Module Einsatz
                 Oberfläche.CheckBoxSonstige2.Enabled = False
             End If
             If Hydrant_STD = 0 Then
-                Oberfläche.CheckBoxSonstige2.CheckState = 0
+                Oberfläche.CheckBoxSonstige2.CheckState = CheckState.Unchecked
 
             Else
-                Oberfläche.CheckBoxSonstige2.CheckState = 1
+                Oberfläche.CheckBoxSonstige2.CheckState = CheckState.Checked
             End If
             If Hagel_STD <> Nothing Then
                 Oberfläche.TextBoxSonstige3.Text = Hagel_STD
@@ -66,10 +66,10 @@ Partial Module Einsatz
                 Oberfläche.CheckBoxSonstige3.Enabled = False
             End If
             If Hagel_STD = 0 Then
-                Oberfläche.CheckBoxSonstige3.CheckState = 0
+                Oberfläche.CheckBoxSonstige3.CheckState = CheckState.Unchecked
 
             Else
-                Oberfläche.CheckBoxSonstige3.CheckState = 1
+                Oberfläche.CheckBoxSonstige3.CheckState = CheckState.Checked
             End If
             If Erdbeben_STD <> Nothing Then
                 Oberfläche.TextBoxSonstige4.Text = Erdbeben_STD
@@ -81,10 +81,10 @@ Partial Module Einsatz
                 Oberfläche.CheckBoxSonstige4.Enabled = False
             End If
             If Erdbeben_STD = 0 Then
-                Oberfläche.CheckBoxSonstige4.CheckState = 0
+                Oberfläche.CheckBoxSonstige4.CheckState = CheckState.Unchecked
 
             Else
-                Oberfläche.CheckBoxSonstige4.CheckState = 1
+                Oberfläche.CheckBoxSonstige4.CheckState = CheckState.Checked
             End If
 
         Catch ex As Exception
@@ -123,10 +123,10 @@ Partial Module Einsatz
             ' Same rule as above: Nothing counts as 0 and leaves the box unticked; non-numeric
             ' text throws and skips the rest of this group.
             If Feuerunklar_eSTD = 0 Then
-                Oberfläche.CheckBoxFW1.CheckState = 0
+                Oberfläche.CheckBoxFW1.CheckState = CheckState.Unchecked
 
             Else
-                Oberfläche.CheckBoxFW1.CheckState = 1
+                Oberfläche.CheckBoxFW1.CheckState = CheckState.Checked
             End If
             If Zigarette_eSTD <> Nothing Then
                 Oberfläche.TextBoxFW2.Text = Zigarette_eSTD
@@ -138,10 +138,10 @@ Partial Module Einsatz
                 Oberfläche.CheckBoxFW2.Enabled = False
             End If
             If Zigarette_eSTD = 0 Then
-                Oberfläche.CheckBoxFW2.CheckState = 0
+                Oberfläche.CheckBoxFW2.CheckState = CheckState.Unchecked
 
             Else
-                Oberfläche.CheckBoxFW2.CheckState = 1
+                Oberfläche.CheckBoxFW2.CheckState = CheckState.Checked
             End If
             If Brandstifter_eSTD <> Nothing Then
                 Oberfläche.TextBoxFW3.Text = Brandstifter_eSTD
@@ -153,10 +153,10 @@ Partial Module Einsatz
                 Oberfläche.CheckBoxFW3.Enabled = False
             End If
             If Brandstifter_eSTD = 0 Then
-                Oberfläche.CheckBoxFW3.CheckState = 0
+                Oberfläche.CheckBoxFW3.CheckState = CheckState.Unchecked
 
             Else
-                Oberfläche.CheckBoxFW3.CheckState = 1
+                Oberfläche.CheckBoxFW3.CheckState = CheckState.Checked
             End If
             If PKW_eSTD <> Nothing Then
                 Oberfläche.TextBoxFW4.Text = PKW_eSTD
@@ -168,10 +168,10 @@ Partial Module Einsatz
                 Oberfläche.CheckBoxFW4.Enabled = False
             End If
             If PKW_eSTD = 0 Then
-                Oberfläche.CheckBoxFW4.CheckState = 0
+                Oberfläche.CheckBoxFW4.CheckState = CheckState.Unchecked
 
             Else
-                Oberfläche.CheckBoxFW4.CheckState = 1
+                Oberfläche.CheckBoxFW4.CheckState = CheckState.Checked
             End If
 
             If Gas_eSTD <> Nothing Then
@@ -184,10 +184,10 @@ Partial Module Einsatz
                 Oberfläche.CheckBoxFW5.Enabled = False
             End If
             If Gas_eSTD = 0 Then
-                Oberfläche.CheckBoxFW5.CheckState = 0
+                Oberfläche.CheckBoxFW5.CheckState = CheckState.Unchecked
 
             Else
-                Oberfläche.CheckBoxFW5.CheckState = 1
+                Oberfläche.CheckBoxFW5.CheckState = CheckState.Checked
             End If
 
             If Bombe_eSTD <> Nothing Then
@@ -200,10 +200,10 @@ Partial Module Einsatz
                 Oberfläche.CheckBoxFW6.Enabled = False
             End If
             If Bombe_eSTD = 0 Then
-                Oberfläche.CheckBoxFW6.CheckState = 0
+                Oberfläche.CheckBoxFW6.CheckState = CheckState.Unchecked
 
             Else
-                Oberfläche.CheckBoxFW6.CheckState = 1
+                Oberfläche.CheckBoxFW6.CheckState = CheckState.Checked
             End If
 
             If Kurzschluss_eSTD <> Nothing Then
@@ -216,10 +216,10 @@ Partial Module Einsatz
                 Oberfläche.CheckBoxFW7.Enabled = False
             End If
             If Kurzschluss_eSTD = 0 Then
-                Oberfläche.CheckBoxFW7.CheckState = 0
+                Oberfläche.CheckBoxFW7.CheckState = CheckState.Unchecked
 
             Else
-                Oberfläche.CheckBoxFW7.CheckState = 1
+                Oberfläche.CheckBoxFW7.CheckState = CheckState.Checked
             End If
 
 
@@ -236,10 +236,10 @@ Partial Module Einsatz
                 Oberfläche.TextBoxFW8.Text = Nothing
             End If
             If Waldbrand_eSTD = 0 Then
-                Oberfläche.CheckBoxFW8.CheckState = 0
+                Oberfläche.CheckBoxFW8.CheckState = CheckState.Unchecked
 
             Else
-                Oberfläche.CheckBoxFW8.CheckState = 1
+                Oberfläche.CheckBoxFW8.CheckState = CheckState.Checked
             End If
             If VU_eSTD <> Nothing Then
                 Oberfläche.TextBoxFW9.Text = VU_eSTD
@@ -251,10 +251,10 @@ Partial Module Einsatz
                 Oberfläche.CheckBoxFW9.Enabled = False
             End If
             If VU_eSTD = 0 Then
-                Oberfläche.CheckBoxFW9.CheckState = 0
+                Oberfläche.CheckBoxFW9.CheckState = CheckState.Unchecked
 
             Else
-                Oberfläche.CheckBoxFW9.CheckState = 1
+                Oberfläche.CheckBoxFW9.CheckState = CheckState.Checked
             End If
 
         Catch ex As Exception
@@ -283,10 +283,10 @@ Partial Module Einsatz
                 Oberfläche.CheckBoxRD1.Enabled = False
             End If
             If Fall_eSTD = 0 Then
-                Oberfläche.CheckBoxRD1.CheckState = 0
+                Oberfläche.CheckBoxRD1.CheckState = CheckState.Unchecked
 
             Else
-                Oberfläche.CheckBoxRD1.CheckState = 1
+                Oberfläche.CheckBoxRD1.CheckState = CheckState.Checked
             End If
             If Schock_eSTD <> Nothing Then
                 Oberfläche.TextBoxRD2.Text = Schock_eSTD
@@ -298,10 +298,10 @@ Partial Module Einsatz
                 Oberfläche.CheckBoxRD2.Enabled = False
             End If
             If Schock_eSTD = 0 Then
-                Oberfläche.CheckBoxRD2.CheckState = 0
+                Oberfläche.CheckBoxRD2.CheckState = CheckState.Unchecked
 
             Else
-                Oberfläche.CheckBoxRD2.CheckState = 1
+                Oberfläche.CheckBoxRD2.CheckState = CheckState.Checked
             End If
             If Kreislauf_eSTD <> Nothing Then
                 Oberfläche.TextBoxRD3.Text = Kreislauf_eSTD
@@ -313,10 +313,10 @@ Partial Module Einsatz
                 Oberfläche.CheckBoxRD3.Enabled = False
             End If
             If Kreislauf_eSTD = 0 Then
-                Oberfläche.CheckBoxRD3.CheckState = 0
+                Oberfläche.CheckBoxRD3.CheckState = CheckState.Unchecked
 
             Else
-                Oberfläche.CheckBoxRD3.CheckState = 1
+                Oberfläche.CheckBoxRD3.CheckState = CheckState.Checked
             End If
             If Vergiftung_eSTD <> Nothing Then
                 Oberfläche.TextBoxRD4.Text = Vergiftung_eSTD
@@ -328,10 +328,10 @@ Partial Module Einsatz
                 Oberfläche.CheckBoxRD4.Enabled = False
             End If
             If Vergiftung_eSTD = 0 Then
-                Oberfläche.CheckBoxRD4.CheckState = 0
+                Oberfläche.CheckBoxRD4.CheckState = CheckState.Unchecked
 
             Else
-                Oberfläche.CheckBoxRD4.CheckState = 1
+                Oberfläche.CheckBoxRD4.CheckState = CheckState.Checked
             End If
             If HI_eSTD <> Nothing Then
                 Oberfläche.TextBoxRD5.Text = HI_eSTD
@@ -343,10 +343,10 @@ Partial Module Einsatz
                 Oberfläche.CheckBoxRD5.Enabled = False
             End If
             If HI_eSTD = 0 Then
-                Oberfläche.CheckBoxRD5.CheckState = 0
+                Oberfläche.CheckBoxRD5.CheckState = CheckState.Unchecked
 
             Else
-                Oberfläche.CheckBoxRD5.CheckState = 1
+                Oberfläche.CheckBoxRD5.CheckState = CheckState.Checked
             End If
             If Schlag_eSTD <> Nothing Then
                 Oberfläche.TextBoxRD6.Text = Schlag_eSTD
@@ -358,10 +358,10 @@ Partial Module Einsatz
                 Oberfläche.CheckBoxRD6.Enabled = False
             End If
             If Schlag_eSTD = 0 Then
-                Oberfläche.CheckBoxRD6.CheckState = 0
+                Oberfläche.CheckBoxRD6.CheckState = CheckState.Unchecked
 
             Else
-                Oberfläche.CheckBoxRD6.CheckState = 1
+                Oberfläche.CheckBoxRD6.CheckState = CheckState.Checked
             End If
         Catch ex As Exception
             Oberfläche.Logbox.Items.Add("Crash| Module fp_parm_lesen | fp_parm_eintragen_eSTD_RD | " & ex.Message)
