@@ -304,7 +304,7 @@ Public Class Oberfläche
     End Sub
 
     Private Sub TextBoxFW1_TextChanged() Handles TextBoxFW1.TextChanged
-        checkboxen.FW10()
+        checkboxen.FW1()
     End Sub
 
     Private Sub TextBoxFW2_TextChanged() Handles TextBoxFW2.TextChanged

@@ -159,7 +159,7 @@ Module checkboxen
     ''' back to the string comparison used by bewerten100. It sets CheckBoxFW1 in every path, and it
     ''' never lets an exception escape to the caller.
     ''' </summary>
-    Public Sub FW10()
+    Public Sub FW1()
 
         Try
             Dim wert As Double
@@ -189,7 +189,7 @@ Module checkboxen
     End Sub
 
     ''' <summary>
-    ''' Same numeric-then-string rule as FW10, for TextBoxFW2 and CheckBoxFW2.
+    ''' Same numeric-then-string rule as FW1, for TextBoxFW2 and CheckBoxFW2.
     ''' </summary>
     Public Sub FW2()
 
@@ -212,7 +212,7 @@ Module checkboxen
     End Sub
 
     ''' <summary>
-    ''' Same numeric-then-string rule as FW10, for TextBoxFW3 and CheckBoxFW3.
+    ''' Same numeric-then-string rule as FW1, for TextBoxFW3 and CheckBoxFW3.
     ''' </summary>
     Public Sub FW3()
 
@@ -235,7 +235,7 @@ Module checkboxen
     End Sub
 
     ''' <summary>
-    ''' Same numeric-then-string rule as FW10, for TextBoxFW4 and CheckBoxFW4.
+    ''' Same numeric-then-string rule as FW1, for TextBoxFW4 and CheckBoxFW4.
     ''' </summary>
     Public Sub FW4()
 
@@ -258,7 +258,7 @@ Module checkboxen
     End Sub
 
     ''' <summary>
-    ''' Same numeric-then-string rule as FW10, for TextBoxFW5 and CheckBoxFW5.
+    ''' Same numeric-then-string rule as FW1, for TextBoxFW5 and CheckBoxFW5.
     ''' </summary>
     Public Sub FW5()
 
@@ -281,7 +281,7 @@ Module checkboxen
     End Sub
 
     ''' <summary>
-    ''' Same numeric-then-string rule as FW10, for TextBoxFW6 and CheckBoxFW6.
+    ''' Same numeric-then-string rule as FW1, for TextBoxFW6 and CheckBoxFW6.
     ''' </summary>
     Public Sub FW6()
 
@@ -304,7 +304,7 @@ Module checkboxen
     End Sub
 
     ''' <summary>
-    ''' Same numeric-then-string rule as FW10, for TextBoxFW7 and CheckBoxFW7.
+    ''' Same numeric-then-string rule as FW1, for TextBoxFW7 and CheckBoxFW7.
     ''' </summary>
     Public Sub FW7()
 
@@ -327,7 +327,7 @@ Module checkboxen
     End Sub
 
     ''' <summary>
-    ''' Same numeric-then-string rule as FW10, for TextBoxFW8 and CheckBoxFW8.
+    ''' Same numeric-then-string rule as FW1, for TextBoxFW8 and CheckBoxFW8.
     ''' </summary>
     Public Sub FW8()
 
@@ -350,7 +350,7 @@ Module checkboxen
     End Sub
 
     ''' <summary>
-    ''' Same numeric-then-string rule as FW10, for TextBoxFW9 and CheckBoxFW9.
+    ''' Same numeric-then-string rule as FW1, for TextBoxFW9 and CheckBoxFW9.
     ''' </summary>
     Public Sub FW9()
 
@@ -373,7 +373,7 @@ Module checkboxen
     End Sub
 
     ''' <summary>
-    ''' Same numeric-then-string rule as FW10, for TextBoxPOL1 and CheckBoxPOL1. POL2 to POL24
+    ''' Same numeric-then-string rule as FW1, for TextBoxPOL1 and CheckBoxPOL1. POL2 to POL24
     ''' follow below in the same shape, so a change to the rule must be repeated in each of them.
     ''' </summary>
     Public Sub POL1()
@@ -926,7 +926,7 @@ Module checkboxen
     End Sub
 
     ''' <summary>
-    ''' Same numeric-then-string rule as FW10, for TextBoxRD1 and CheckBoxRD1. RD2 to RD6 repeat it
+    ''' Same numeric-then-string rule as FW1, for TextBoxRD1 and CheckBoxRD1. RD2 to RD6 repeat it
     ''' for their own controls.
     ''' </summary>
     Public Sub RD1()
@@ -1065,7 +1065,7 @@ Module checkboxen
     End Sub
 
     ''' <summary>
-    ''' Same numeric-then-string rule as FW10, for TextBoxSonstige1 and CheckBoxSonstige1. sonst2 to
+    ''' Same numeric-then-string rule as FW1, for TextBoxSonstige1 and CheckBoxSonstige1. sonst2 to
     ''' sonst4 repeat it for their own controls.
     ''' </summary>
     Public Sub sonst1()
