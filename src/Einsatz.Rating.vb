@@ -14,13 +14,13 @@ Partial Module Einsatz
         doc.Load(fp_Pfad_speichern)
         ' The // path finds Rating elements at any depth, and every match gets the same text box
         ' value. Each matched element must carry a value attribute.
-        For Each knoten As XmlNode In CType(doc.SelectNodes("//Rating/UpperLimitEasy"), XmlNodeList)
+        For Each knoten As XmlNode In doc.SelectNodes("//Rating/UpperLimitEasy")
             knoten.Attributes("value").Value = Oberfläche.TextBox7.Text
         Next
-        For Each knoten As XmlNode In CType(doc.SelectNodes("//Rating/UpperLimitMedium"), XmlNodeList)
+        For Each knoten As XmlNode In doc.SelectNodes("//Rating/UpperLimitMedium")
             knoten.Attributes("value").Value = Oberfläche.TextBox8.Text
         Next
-        For Each knoten As XmlNode In CType(doc.SelectNodes("//Rating/UpperLimitHard"), XmlNodeList)
+        For Each knoten As XmlNode In doc.SelectNodes("//Rating/UpperLimitHard")
             knoten.Attributes("value").Value = Oberfläche.TextBox9.Text
         Next
 
@@ -36,22 +36,22 @@ Partial Module Einsatz
 
         ' If there are several matches, the last value wins. If there are none, the text box keeps
         ' its old text.
-        For Each student As XAttribute In UpperLimitEasy
-            MsgBox(student.Value)
-            Oberfläche.TextBox7.Text = student.Value
+        For Each Wert As XAttribute In UpperLimitEasy
+            MsgBox(Wert.Value)
+            Oberfläche.TextBox7.Text = Wert.Value
         Next
 
         Dim UpperLimitMedium As IEnumerable(Of XAttribute) = doc.Elements("Rating").Elements("UpperLimitMedium").Attributes("value")
 
-        For Each student As XAttribute In UpperLimitMedium
+        For Each Wert As XAttribute In UpperLimitMedium
 
-            Oberfläche.TextBox8.Text = student.Value
+            Oberfläche.TextBox8.Text = Wert.Value
         Next
 
         Dim UpperLimitHard As IEnumerable(Of XAttribute) = doc.Elements("Rating").Elements("UpperLimitHard").Attributes("value")
 
-        For Each student As XAttribute In UpperLimitHard
-            Oberfläche.TextBox9.Text = student.Value
+        For Each Wert As XAttribute In UpperLimitHard
+            Oberfläche.TextBox9.Text = Wert.Value
         Next
     End Sub
 End Module
