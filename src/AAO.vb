@@ -208,7 +208,6 @@ Module AAO
                     ' through the mode check below before any digits are appended.
                     If Current = Nothing Then Current = chars 'Wenn Momentan nichts in dem String dann option
 
-                    Dim LOL As Integer = Current.Count - 1 'Zählung der Buchstaben in Current
                     If Current.Count - 1 > 0 Then
 
                         Try

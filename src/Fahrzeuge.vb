@@ -18,7 +18,7 @@ Module Fahrzeuge
     Public FZPROT As Object
     Public FZLADUNG As Object
     Public Tor As Object
-    Public SpiecherTor As String = Nothing
+    Public SpeicherTor As String = Nothing
     Public Nr As Object
 
     Public lange As Object
@@ -71,7 +71,7 @@ Module Fahrzeuge
         Oberfläche.ListBox4.Items.Clear()
 
         'FZ (angefordert) auslesen
-        sr = New IO.StreamReader(CStr(Modpfadordner & "\specs\wib_fz.xml"), System.Text.Encoding.GetEncoding("UTF-16"))
+        sr = New IO.StreamReader(Modpfadordner & "\specs\wib_fz.xml", System.Text.Encoding.GetEncoding("UTF-16"))
         ' wib_fz stays in the module after loading, and einzel_FZ_Speichern edits and writes this
         ' same tree.
         wib_fz = XElement.Load(sr)
@@ -141,7 +141,7 @@ Module Fahrzeuge
         Oberfläche.TextBoxFunkName.Text = Oberfläche.ComboBoxWibFZ.SelectedItem
         Oberfläche.TextBoxFZNummer.Text = Oberfläche.ListBoxFZNummer.SelectedItem
         'FZ (angefordert) auslesen
-        sr = New IO.StreamReader(CStr(Modpfadordner & "\specs\wib_fz.xml"), System.Text.Encoding.GetEncoding("UTF-16"))
+        sr = New IO.StreamReader(Modpfadordner & "\specs\wib_fz.xml", System.Text.Encoding.GetEncoding("UTF-16"))
         wib_fz = XElement.Load(sr)
 
         'FZCode holen
@@ -800,8 +800,8 @@ Module Fahrzeuge
     ''' reloads the lists and reselects the same index.
     ''' </summary>
     Sub einzel_FZ_Speichern()
-        ' SpiecherTor is reset because the gate string is built by appending below.
-        SpiecherTor = Nothing
+        ' SpeicherTor is reset because the gate string is built by appending below.
+        SpeicherTor = Nothing
         Try
 
             FZAuswahl = Oberfläche.ComboBoxWibFZ.SelectedIndex
@@ -835,13 +835,13 @@ Module Fahrzeuge
 
             'FZTor Muxer 
 
-            Dim TorSammeln(,) As Object = New Object(,) {{(Oberfläche.ComboBox9)}, {(Oberfläche.ComboBox10)}, {(Oberfläche.ComboBox11)}, {(Oberfläche.ComboBox12)}, {(Oberfläche.ComboBox13)}, {(Oberfläche.ComboBox14)}, {(Oberfläche.ComboBox15)}, {(Oberfläche.ComboBox16)}, {(Oberfläche.ComboBox17)}, {(Oberfläche.ComboBox18)}, {(Oberfläche.ComboBox19)}, {(Oberfläche.ComboBox20)}, {(Oberfläche.ComboBox21)}, {(Oberfläche.ComboBox22)}, {(Oberfläche.ComboBox23)}, {(Oberfläche.ComboBox24)}, {(Oberfläche.ComboBox25)}, {(Oberfläche.ComboBox26)}, {(Oberfläche.ComboBox27)}, {(Oberfläche.ComboBox28)}, {(Oberfläche.ComboBox29)}, {(Oberfläche.ComboBox30)}, {(Oberfläche.ComboBox31)}, {(Oberfläche.ComboBox32)}, {(Oberfläche.ComboBox33)}}
+            Dim TorSammeln(,) As Object = New Object(,) {{Oberfläche.ComboBox9}, {Oberfläche.ComboBox10}, {Oberfläche.ComboBox11}, {Oberfläche.ComboBox12}, {Oberfläche.ComboBox13}, {Oberfläche.ComboBox14}, {Oberfläche.ComboBox15}, {Oberfläche.ComboBox16}, {Oberfläche.ComboBox17}, {Oberfläche.ComboBox18}, {Oberfläche.ComboBox19}, {Oberfläche.ComboBox20}, {Oberfläche.ComboBox21}, {Oberfläche.ComboBox22}, {Oberfläche.ComboBox23}, {Oberfläche.ComboBox24}, {Oberfläche.ComboBox25}, {Oberfläche.ComboBox26}, {Oberfläche.ComboBox27}, {Oberfläche.ComboBox28}, {Oberfläche.ComboBox29}, {Oberfläche.ComboBox30}, {Oberfläche.ComboBox31}, {Oberfläche.ComboBox32}, {Oberfläche.ComboBox33}}
             For T = 0 To TorSammeln.GetUpperBound(0)
                 ' Each box appends its SelectedIndex as text, and FZ_Ausgewaelt reads one
                 ' character per box. The value only reads back correctly while every box has an
                 ' index from 0 to 9; an index of 10 adds two characters and shifts every later
                 ' slot.
-                SpiecherTor &= CType((TorSammeln(T, 0)), ComboBox).SelectedIndex
+                SpeicherTor &= CType(TorSammeln(T, 0), ComboBox).SelectedIndex
             Next
 
             FZPfad = Modpfadordner & "\specs\wib_fz.xml"
@@ -892,13 +892,13 @@ Module Fahrzeuge
 
             Try
 
-                If SpiecherTor = Nothing Then
+                If SpeicherTor = Nothing Then
                     FZLadungSpeichern = "(null)"
                 End If
                 Dim FZTor = From n In wib_fz.Elements("string")
                         Where n.@name = "FZROL" & FZNummerSpeichern
                         Select n
-                FZTor.Value = SpiecherTor
+                FZTor.Value = SpeicherTor
             Catch ex As Exception
             End Try
 
@@ -1011,7 +1011,7 @@ Module Fahrzeuge
 
             ' The new vehicle has the highest number and FZ_einlesen adds names in number order,
             ' so it is the last item.
-            Oberfläche.ComboBoxWibFZ.SelectedIndex = OberFläche.ComboBoxWibFZ.Items.Count - 1
+            Oberfläche.ComboBoxWibFZ.SelectedIndex = Oberfläche.ComboBoxWibFZ.Items.Count - 1
             ' The handler is called explicitly so the fields for the new entry are filled before
             ' einzel_FZ_Speichern reads them back.
             Oberfläche.ComboBoxWibFZ_SelectedIndexChanged()
@@ -1131,7 +1131,7 @@ Module Fahrzeuge
             Oberfläche.Logbox.Items.Add("Module Fahrzeuge | Neues_FZ()| neues Fahrzeug geladen ")
             Oberfläche.log()
 
-            Oberfläche.ComboBoxWibFZ.SelectedIndex = OberFläche.ComboBoxWibFZ.Items.Count - 1
+            Oberfläche.ComboBoxWibFZ.SelectedIndex = Oberfläche.ComboBoxWibFZ.Items.Count - 1
             Oberfläche.ComboBoxWibFZ_SelectedIndexChanged()
 
             einzel_FZ_Speichern()

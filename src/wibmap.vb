@@ -135,21 +135,21 @@ Module wibmap
     Sub Verzögerung()
 
         Dim mappath As String
-        Dim Anahalt_Geschw As Integer
+        Dim Anhalte_Geschw As Integer
 
         Try
-            Anahalt_Geschw = 0
+            Anhalte_Geschw = 0
             mappath = modpfadordner & "\specs\wibmap.xml"
 
             sr = New StreamReader(mappath, System.Text.Encoding.GetEncoding("UTF-16"))
             wib_map = XElement.Load(sr)
 
             Dim FZnr = From i In wib_map.Elements("string") Where i.@name = ("MAPVZ1001") Select i
-            Anahalt_Geschw = FZnr.Value
+            Anhalte_Geschw = FZnr.Value
 
             Dim VZnr = From i In wib_map.Elements("string") Where i.@name = ("MAPIT" & Oberfläche.Anfahrt_verzögern) Select i
             ' Deceleration is MAPIT for the chosen entry times MAPVZ1001, e.g. 4 × 25 gives 100.
-            Oberfläche.TextBox4.Text = VZnr.Value * Anahalt_Geschw
+            Oberfläche.TextBox4.Text = VZnr.Value * Anhalte_Geschw
 
             sr.Close()
         Catch ex As Exception
