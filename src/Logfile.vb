@@ -36,7 +36,7 @@ Public Class Logfile
             End Try
         Next
     End Sub
-    Public Sub Button1_Click() Handles RadioButtonLog.Click
+    Public Sub RadioButtonLog_Click() Handles RadioButtonLog.Click
         ListView1.Items.Clear()
         Dim rng As Long = 0
         Dim gesamt = File.ReadAllText(Application.StartupPath + "\Log.log")

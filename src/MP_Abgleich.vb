@@ -12,8 +12,6 @@ Partial Public Class MP_Abgleich
         Dim datei_wb As IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(Oberfläche.ModPfadListe.SelectedItem & "\specs\wb_parm.xml")
         Dim wb_parm As String = datei_wb.ReadToEnd
 
-        Dim Text As String
-        Text = wb_parm
         Dim Bytes As Byte()
         ReDim Bytes(204800)
 
@@ -30,7 +28,7 @@ Partial Public Class MP_Abgleich
             sSocket.Listen(0)
             Dim Antwort As Socket = sSocket.Accept
 
-            Bytes = Encoding.UTF8.GetBytes(Text)
+            Bytes = Encoding.UTF8.GetBytes(wb_parm)
             Antwort.Send(Bytes)
             Antwort.Close()
         Catch ex As Exception
